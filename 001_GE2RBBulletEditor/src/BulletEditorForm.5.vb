@@ -81,7 +81,7 @@ Partial Public Class BulletEditorForm
             End If
     End Sub
     Private Sub category7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles category7.SelectedIndexChanged
-        Dim i As String
+        Dim i As Integer
         Dim temp As String
         temp = Bullet7.Text
 
@@ -193,7 +193,7 @@ Partial Public Class BulletEditorForm
     ''' Same filtering rules as category7_SelectedIndexChanged.
     ''' </summary>
     Private Sub category8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles category8.SelectedIndexChanged
-        Dim i As String
+        Dim i As Integer
         Dim temp As String
         temp = Bullet8.Text
 
