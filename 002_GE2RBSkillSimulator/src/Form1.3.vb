@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub submit_Click()
+    Private Sub submit_Click() Handles submit.Click
         Dim i As Integer
         Dim s() As String
 
@@ -374,8 +374,8 @@ Partial Public Class Form1
                     Result.Text += "　　　　空きスロット：" & j_shield & Environment.NewLine
 
                     '武器の合成元
-                    If CheckBox2.CheckState = 1 And s(17) <> "合成" Then
-                        weapon_origin(s(19), "装甲")
+                    If CheckBox2.CheckState = 1 And s_shield(17) <> "合成" Then
+                        weapon_origin(s_shield(17), "装甲")
                     End If
                 End If
             End If

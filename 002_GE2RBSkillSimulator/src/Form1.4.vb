@@ -35,10 +35,12 @@ Partial Public Class Form1
 
             line_array = line.Split(",")
             If skillName = line_array(0) And skillLevel < line_array(1) Then
+                reader.Close()
                 Return False
             End If
             line = reader.ReadLine()
         Loop
+        reader.Close()
 
         Return True
 
@@ -102,6 +104,7 @@ Partial Public Class Form1
 
                 line = reader.ReadLine()
             Loop
+            reader.Close()
         ElseIf genre = "銃身" Then
             ' Gun rows have skill pairs in 9–16 and the origin in 18. The origin is written before
             ' the current form, so guns are listed oldest first.
@@ -134,6 +137,7 @@ Partial Public Class Form1
 
                 line = reader.ReadLine()
             Loop
+            reader.Close()
 
         ElseIf genre = "装甲" Then
             ' Armor rows have skill pairs in 8–15 and the origin in 17. They follow the same
@@ -465,6 +469,10 @@ Partial Public Class Form1
         submit_Click()
     End Sub
 
+    Private Sub myset_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles myset.SelectionChangeCommitted
+        submit_Click()
+    End Sub
+
 #Region "セット選手紹介"
     Private Sub 複合スキル登録ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 複合スキル登録ToolStripMenuItem1.Click
         Dim form As New full_set
@@ -540,6 +548,7 @@ Partial Public Class Form1
 
                 line = reader.ReadLine()
             Loop
+            reader.Close()
 
         ElseIf genre = "銃身" Then
             Dim reader As New StreamReader(gun_pass, Encoding.GetEncoding("Shift-JIS"))
@@ -569,6 +578,7 @@ Partial Public Class Form1
 
                 line = reader.ReadLine()
             Loop
+            reader.Close()
 
         ElseIf genre = "装甲" Then
 
@@ -599,6 +609,7 @@ Partial Public Class Form1
 
                 line = reader.ReadLine()
             Loop
+            reader.Close()
 
         End If
     End Sub
@@ -635,6 +646,7 @@ Partial Public Class Form1
 
             line = reader.ReadLine()
         Loop
+        reader.Close()
 
         ' The chosen blade's own skills were added by the loop above and are added again by this
         ' call, followed by the skills of its earlier forms. The duplicate pass below keeps the
@@ -714,6 +726,7 @@ Partial Public Class Form1
 
             line = reader.ReadLine()
         Loop
+        reader.Close()
 
         ' The checked copies added by the loop above are the ones the duplicate pass removes. The
         ' copies this call adds are unchecked, so the check state comes only from the step below.

@@ -297,7 +297,7 @@ Partial Public Class Form1
                         ' The target is reopened in append mode for each matching row. Writing an
                         ' empty line first puts the copied row on its own line even if the file
                         ' did not end with a line break.
-                        sw = New System.IO.StreamWriter("db/sword.csv", True, System.Text.Encoding.Default)
+                        sw = New System.IO.StreamWriter("db/sword.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                         sw.WriteLine("")
                         sw.Write(line)
                         sw.Flush()
@@ -325,7 +325,7 @@ Partial Public Class Form1
 
                 If data(0) <> "" Then
                     If data(17) = "【カスタム神機】" Then
-                        sw = New System.IO.StreamWriter("db/gun.csv", True, System.Text.Encoding.Default)
+                        sw = New System.IO.StreamWriter("db/gun.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                         sw.WriteLine("")
                         sw.Write(line)
                         sw.Flush()
@@ -353,7 +353,7 @@ Partial Public Class Form1
 
                 If data(0) <> "" Then
                     If data(16) = "【カスタム神機】" Then
-                        sw = New System.IO.StreamWriter("db/shield.csv", True, System.Text.Encoding.Default)
+                        sw = New System.IO.StreamWriter("db/shield.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                         sw.WriteLine("")
                         sw.Write(line)
                         sw.Flush()

@@ -98,7 +98,7 @@ Public Class Heritage
             Dim temp_comments() As String
 
             Try
-                sw = New StreamWriter("custom/heritage.csv", True, System.Text.Encoding.Default)
+                sw = New StreamWriter("custom/heritage.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                 sw.Write(ComboBox4.Text & "," & ComboBox1.Text & "," & ComboBox2.Text & "," & ComboBox3.Text)
                 ' Ends the row so the next append starts on its own line.
                 sw.WriteLine("")

@@ -101,7 +101,7 @@ Public Class full_set
         ' Any text other than "その他", including typed text, writes the "遺された神機" row.
         If (ComboBox1.Text = "その他") Then
 
-          Dim sw As New System.IO.StreamWriter("db/ex_skill.csv", True, System.Text.Encoding.Default)
+          Dim sw As New System.IO.StreamWriter("db/ex_skill.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
           ' A tenth field tags the row, and load_start shows only the first nine.
           sw.Write(TextBox1.Text & "," & TextBox2.Text & "," & TextBox6.Text & "," & TextBox3.Text & "," & TextBox7.Text & "," & TextBox4.Text & "," & TextBox8.Text & "," & TextBox5.Text & "," & TextBox9.Text & "," & "－")
           sw.WriteLine("")
@@ -113,7 +113,7 @@ Public Class full_set
 
         Else
 
-          Dim sw As New System.IO.StreamWriter("db/ex_skill.csv", True, System.Text.Encoding.Default)
+          Dim sw As New System.IO.StreamWriter("db/ex_skill.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
           sw.Write(TextBox1.Text & "," & TextBox2.Text & "," & TextBox6.Text & "," & TextBox3.Text & "," & TextBox7.Text & "," & TextBox4.Text & "," & TextBox8.Text & "," & TextBox5.Text & "," & TextBox9.Text & "," & "遺された神機")
           sw.WriteLine("")
           sw.Flush()

@@ -453,6 +453,34 @@ Public Class property_reverse
                             End If
 
                         End If
+                    ElseIf Propertys.Text = "火＋雷＋神属性" Then
+                        If Property＿VAL.Text = "◎" Then
+
+                            If (part(6) = "◎" Or part(6) = "◎◎") And (part(8) = "◎" Or part(8) = "◎◎") And (part(9) = "◎" Or part(9) = "◎◎") Then
+                                DataGridView1.Rows.Add()
+                                DataGridView1.Rows(idx).Cells(0).Value = part(0)
+                                DataGridView1.Rows(idx).Cells(1).Value = part(1)
+                                DataGridView1.Rows(idx).Cells(2).Value = part(2)
+                                DataGridView1.Rows(idx).Cells(3).Value = part(6)
+                                DataGridView1.Rows(idx).Cells(4).Value = part(7)
+                                DataGridView1.Rows(idx).Cells(5).Value = part(8)
+                                DataGridView1.Rows(idx).Cells(6).Value = part(9)
+                                idx = 1 + idx
+                            End If
+                        Else
+                            If part(6) = "◎◎" And part(8) = "◎◎" And part(9) = "◎◎" Then
+                                DataGridView1.Rows.Add()
+                                DataGridView1.Rows(idx).Cells(0).Value = part(0)
+                                DataGridView1.Rows(idx).Cells(1).Value = part(1)
+                                DataGridView1.Rows(idx).Cells(2).Value = part(2)
+                                DataGridView1.Rows(idx).Cells(3).Value = part(6)
+                                DataGridView1.Rows(idx).Cells(4).Value = part(7)
+                                DataGridView1.Rows(idx).Cells(5).Value = part(8)
+                                DataGridView1.Rows(idx).Cells(6).Value = part(9)
+                                idx = 1 + idx
+                            End If
+
+                        End If
                     ElseIf Propertys.Text = "氷＋雷＋神属性" Then
                         If Property＿VAL.Text = "◎" Then
 
@@ -895,6 +923,34 @@ Public Class property_reverse
                             End If
 
                         End If
+                    ElseIf Propertys.Text = "火＋雷＋神属性" Then
+                        If Property＿VAL.Text = "◎" Then
+
+                            If (part(5) = "◎" Or part(5) = "◎◎") And (part(7) = "◎" Or part(7) = "◎◎") And (part(8) = "◎" Or part(8) = "◎◎") Then
+                                DataGridView1.Rows.Add()
+                                DataGridView1.Rows(idx).Cells(0).Value = part(0)
+                                DataGridView1.Rows(idx).Cells(1).Value = part(1)
+                                DataGridView1.Rows(idx).Cells(2).Value = part(2)
+                                DataGridView1.Rows(idx).Cells(3).Value = part(5)
+                                DataGridView1.Rows(idx).Cells(4).Value = part(6)
+                                DataGridView1.Rows(idx).Cells(5).Value = part(7)
+                                DataGridView1.Rows(idx).Cells(6).Value = part(8)
+                                idx = 1 + idx
+                            End If
+                        Else
+                            If part(5) = "◎◎" And part(7) = "◎◎" And part(8) = "◎◎" Then
+                                DataGridView1.Rows.Add()
+                                DataGridView1.Rows(idx).Cells(0).Value = part(0)
+                                DataGridView1.Rows(idx).Cells(1).Value = part(1)
+                                DataGridView1.Rows(idx).Cells(2).Value = part(2)
+                                DataGridView1.Rows(idx).Cells(3).Value = part(5)
+                                DataGridView1.Rows(idx).Cells(4).Value = part(6)
+                                DataGridView1.Rows(idx).Cells(5).Value = part(7)
+                                DataGridView1.Rows(idx).Cells(6).Value = part(8)
+                                idx = 1 + idx
+                            End If
+
+                        End If
                     ElseIf Propertys.Text = "氷＋雷＋神属性" Then
                         If Property＿VAL.Text = "◎" Then
 
@@ -1317,6 +1373,34 @@ Public Class property_reverse
                             End If
                         Else
                             If part(4) = "◎◎" And part(5) = "◎◎" And part(7) = "◎◎" Then
+                                DataGridView1.Rows.Add()
+                                DataGridView1.Rows(idx).Cells(0).Value = part(0)
+                                DataGridView1.Rows(idx).Cells(1).Value = part(1)
+                                DataGridView1.Rows(idx).Cells(2).Value = part(2)
+                                DataGridView1.Rows(idx).Cells(3).Value = part(4)
+                                DataGridView1.Rows(idx).Cells(4).Value = part(5)
+                                DataGridView1.Rows(idx).Cells(5).Value = part(6)
+                                DataGridView1.Rows(idx).Cells(6).Value = part(7)
+                                idx = 1 + idx
+                            End If
+
+                        End If
+                    ElseIf Propertys.Text = "火＋雷＋神属性" Then
+                        If Property＿VAL.Text = "◎" Then
+
+                            If (part(4) = "◎" Or part(4) = "◎◎") And (part(6) = "◎" Or part(6) = "◎◎") And (part(7) = "◎" Or part(7) = "◎◎") Then
+                                DataGridView1.Rows.Add()
+                                DataGridView1.Rows(idx).Cells(0).Value = part(0)
+                                DataGridView1.Rows(idx).Cells(1).Value = part(1)
+                                DataGridView1.Rows(idx).Cells(2).Value = part(2)
+                                DataGridView1.Rows(idx).Cells(3).Value = part(4)
+                                DataGridView1.Rows(idx).Cells(4).Value = part(5)
+                                DataGridView1.Rows(idx).Cells(5).Value = part(6)
+                                DataGridView1.Rows(idx).Cells(6).Value = part(7)
+                                idx = 1 + idx
+                            End If
+                        Else
+                            If part(4) = "◎◎" And part(6) = "◎◎" And part(7) = "◎◎" Then
                                 DataGridView1.Rows.Add()
                                 DataGridView1.Rows(idx).Cells(0).Value = part(0)
                                 DataGridView1.Rows(idx).Cells(1).Value = part(1)

@@ -331,6 +331,7 @@ Public Class weapon_reverse
             Do
                 ' Each row of ex_skill.csv needs at least eight fields.
                 If skill_name = tokens(0) And ((tokens(1) = skill) Or (tokens(3) = skill) Or (tokens(5) = skill) Or tokens(7) = skill) Then
+                    f.Close()
                     Return (True)
                 End If
                 idx = 1 + idx

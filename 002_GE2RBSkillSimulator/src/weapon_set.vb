@@ -164,9 +164,8 @@ Public Class weapon_set
             ' The same file is passed twice, so nameCheck scans it two times.
             If nameCheck(customName.Text, Me.sword_pass, "db/sword.csv") = True Then
                 Try
-                    ' Appends in the system default encoding, while every reader here decodes
-                    ' Shift-JIS.
-                    Dim sw As New System.IO.StreamWriter("db/sword.csv", True, System.Text.Encoding.Default)
+                    ' Appends in Shift-JIS, the encoding every reader here decodes.
+                    Dim sw As New System.IO.StreamWriter("db/sword.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                     ' Starts the row on a new line; rows are written without a trailing newline,
                     ' so the next append also starts on its own line.
                     sw.WriteLine("")
@@ -181,7 +180,7 @@ Public Class weapon_set
         ElseIf category.Text = "銃身" Then
             If nameCheck(customName.Text, Me.gun_pass, "db/gun.csv") = True Then
                 Try
-                    Dim gu As New System.IO.StreamWriter("db/gun.csv", True, System.Text.Encoding.Default)
+                    Dim gu As New System.IO.StreamWriter("db/gun.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                     gu.WriteLine("")
                     gu.Write(genre.Text & "," & customName.Text & "," & rank.Text & "," & cut.Text & "," & clash.Text & "," & fire.Text & "," & ice.Text & "," & thunder.Text & "," & god.Text & "," & skill1.Text & "," & lv1.Text & "," & skill2.Text & "," & lv2.Text & "," & skill3.Text & "," & lv3.Text & "," & skill4.Text & "," & lv4.Text & ",【カスタム神機】,合成")
                     gu.Flush()
@@ -194,7 +193,7 @@ Public Class weapon_set
         ElseIf category.Text = "装甲" Then
             If nameCheck(customName.Text, Me.shield_pass, "db/shield.csv") = True Then
                 Try
-                    Dim sh As New System.IO.StreamWriter("db/shield.csv", True, System.Text.Encoding.Default)
+                    Dim sh As New System.IO.StreamWriter("db/shield.csv", True, System.Text.Encoding.GetEncoding("shift_jis"))
                     sh.WriteLine("")
                     sh.Write(genre.Text & "," & customName.Text & "," & rank.Text & "," & cut.Text & "," & fire.Text & "," & ice.Text & "," & thunder.Text & "," & god.Text & "," & skill1.Text & "," & lv1.Text & "," & skill2.Text & "," & lv2.Text & "," & skill3.Text & "," & lv3.Text & "," & skill4.Text & "," & lv4.Text & ",【カスタム神機】,合成")
                     sh.Flush()
