@@ -147,7 +147,7 @@ Public Class gan_Sim
 
     ''' <summary>
     ''' Genre and name ("genre,name") of every part marked "○" in the exclude files. The files have
-    ''' no header; a missing file leaves nothing out.
+    ''' no header.
     ''' </summary>
     Private Function exclude_read() As List(Of String)
         Dim exclude As New List(Of String)
@@ -158,16 +158,14 @@ Public Class gan_Sim
 
         For Each kind As String In {"short", "long", "buster", "hammer", "spear", "scythe", "blast", "assault", "sniper", "shot", "back", "shield", "tower"}
             pass = "db/set/exclude/exclude_" & kind & ".csv"
-            If System.IO.File.Exists(pass) Then
-                sr = New System.IO.StreamReader(pass, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            sr = New System.IO.StreamReader(pass, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            str = sr.ReadLine()
+            Do Until IsNothing(str)
+                strsp = str.Split(","c)
+                If strsp(2) = "○" Then exclude.Add(strsp(0) & "," & strsp(1))
                 str = sr.ReadLine()
-                Do Until IsNothing(str)
-                    strsp = str.Split(","c)
-                    If strsp.Length > 2 AndAlso strsp(2) = "○" Then exclude.Add(strsp(0) & "," & strsp(1))
-                    str = sr.ReadLine()
-                Loop
-                sr.Close()
-            End If
+            Loop
+            sr.Close()
         Next
         Return exclude
     End Function
