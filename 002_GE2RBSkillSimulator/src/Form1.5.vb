@@ -238,7 +238,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub GE2RB公式サイトへToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GE2RB公式サイトへToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("http://www.godeater.jp/")
+        Try
+            System.Diagnostics.Process.Start("http://www.godeater.jp/")
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono on Linux hands no address to a browser by itself; xdg-open does.
+            System.Diagnostics.Process.Start("xdg-open", "http://www.godeater.jp/")
+        End Try
     End Sub
 
     Private Sub 属性装備逆引きToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 属性装備逆引きToolStripMenuItem.Click

@@ -8,7 +8,12 @@ Public Class ex
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("http://tools.example/etc/ge2rb_ss.html") '開くページ
+        Try
+            System.Diagnostics.Process.Start("http://tools.example/etc/ge2rb_ss.html") '開くページ
+        Catch err As System.ComponentModel.Win32Exception
+            ' Mono on Linux hands no address to a browser by itself; xdg-open does.
+            System.Diagnostics.Process.Start("xdg-open", "http://tools.example/etc/ge2rb_ss.html")
+        End Try
 
     End Sub
 

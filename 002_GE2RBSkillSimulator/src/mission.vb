@@ -403,9 +403,10 @@ Public Class mission
 
     ''' <summary>
     ''' Each selected cell in a monster column, not only the clicked one, shows the details of every
-    ''' matching row in aragami.csv. A name listed twice gives two message boxes.
+    ''' matching row in aragami.csv. A name listed twice gives two message boxes. CellMouseClick comes
+    ''' after the click has selected its cell; under Mono CellClick comes before.
     ''' </summary>
-    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseClick
 
 
         Dim oneCell As DataGridViewCell
