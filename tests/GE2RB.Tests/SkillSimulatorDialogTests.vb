@@ -265,8 +265,8 @@ Public Class SkillSimulatorDialogTests
                     Inner(Sub() w.Button1.PerformClick())
                 Next
             End Sub)
-        Assert.Equal(19, Lines("db/gun.csv").Last().Split(","c).Length)
-        Assert.Equal(18, Lines("db/shield.csv").Last().Split(","c).Length)
+        Assert.Equal("スナイパー,長銃零,3,90,140,－,－,◎,－,攻撃力UP,2,移動速度,3,,,,,【カスタム神機】,合成", Lines("db/gun.csv").Last())
+        Assert.Equal("バックラー,小盾零,2,60,◎,－,－,－,防御力UP,2,耐久値上限,2,,,,,【カスタム神機】,合成", Lines("db/shield.csv").Last())
         Raise(f.gun, "OnClick", EventArgs.Empty)
         Pick(f.gun, "長銃零")
         Raise(f.shield, "OnClick", EventArgs.Empty)
