@@ -217,21 +217,21 @@ Partial Public Class Form1
 
             If line_array(1) = Me.myset.Text Then
 
-                ' The genre is set before the weapon name. The name is blanked and its skill list
-                ' cleared before the saved name is assigned, so assigning it is always a change of
-                ' text.
+                ' The genre is set before the weapon name. The choice is undone (a drop-down list
+                ' ignores Text = "") and its skill list cleared before the saved name is assigned,
+                ' so assigning it is always a change of selection.
                 genre_sword.Text = line_array(3)
-                sword.Text = ""
+                sword.SelectedIndex = -1
                 sword_skill.Items.Clear()
                 sword.Text = line_array(2)
 
                 genre_gun.Text = line_array(10)
-                gun.Text = ""
+                gun.SelectedIndex = -1
                 gun_skill.Items.Clear()
                 gun.Text = line_array(9)
 
                 genre_shield.Text = line_array(17)
-                shield.Text = ""
+                shield.SelectedIndex = -1
                 shield_skill.Items.Clear()
                 shield.Text = line_array(16)
 
