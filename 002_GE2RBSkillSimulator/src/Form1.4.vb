@@ -338,7 +338,7 @@ Partial Public Class Form1
         unit.Items.Clear()
         parts1.Items.Clear()
         parts2.Items.Clear()
-        ba.Items.Clear()
+        ba.SelectedIndex = -1
 
         genre_sword.Text = "すべて"
         genre_gun.Text = "すべて"
@@ -349,7 +349,7 @@ Partial Public Class Form1
         rank_shield.Text = "-"
         Label14.Text = "："
 
-        ' If this changes the selected category, ba_Click refills ba after it was cleared above.
+        ' If this changes the selected category, ba_Click refills ba; otherwise ba keeps its list.
         ba_category.Text = "ショートブレード"
 
         ' The genre handlers run after the genres are reset, and then the result is rebuilt.
