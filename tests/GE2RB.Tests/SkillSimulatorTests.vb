@@ -133,6 +133,8 @@ Public Class SkillSimulatorTests
         Assert.Equal("", f.Result.Text)
         Assert.Equal({"すべて", "", "すべて", "", "すべて", "", "", "", ""}, Chosen())
         Assert.Empty(ItemsOf(f.unit))
+        Assert.Equal({"", "ショートブレード"}, {f.ba.Text, f.ba_category.Text})
+        Assert.Equal({"疾風斬り", "回転斬り"}, ItemsOf(f.ba))
         Assert.Equal(7, f.sword.Items.Count)
     End Sub
 
