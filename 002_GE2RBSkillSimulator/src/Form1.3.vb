@@ -647,7 +647,7 @@ Partial Public Class Form1
                 ' Columns 3/4 and 5/6 are optional pairs. Spaces in the second column of each pair
                 ' become line breaks.
                 If s_ba(3) <> "" Then
-                    Result.Text += Environment.NewLine & " ＜" & s_ba(3) & "）" & Environment.NewLine & "　　" & s_ba(4).Replace(" ", Environment.NewLine & "　　")
+                    Result.Text += Environment.NewLine & " ＜" & s_ba(3) & "）" & Environment.NewLine & "　　" & s_ba(4).Replace(" ", Environment.NewLine)
                 End If
                 If s_ba(5) <> "" Then
                     Result.Text += Environment.NewLine & " ＜" & s_ba(5) & "）" & Environment.NewLine & "　　" & s_ba(6).Replace(" ", Environment.NewLine & "　　")
