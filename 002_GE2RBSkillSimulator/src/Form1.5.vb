@@ -221,7 +221,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub スキル一式逆引きToolStripMenuItem_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub スキル一式逆引きToolStripMenuItem_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles スキル一式逆引きToolStripMenuItem.MouseEnter
         ToolStripStatusLabel1.Text = "スキルから装備一式を表示します"
     End Sub
 

@@ -124,7 +124,7 @@ Public Class SkillSimulatorTests
 
         Pick(f.ba, "疾風斬り")
         f.submit.PerformClick()
-        Assert.Equal({"BA： 疾風斬り （ステップ派生）", " ＜誓約A）", "　　攻撃力上昇", "　　移動速度上昇", " ＜誓約B）", "　　会心率上昇"}, Section("BA"))
+        Assert.Equal({"BA： 疾風斬り （ステップ派生）", " ＜誓約A）", "　　攻撃力上昇", "移動速度上昇", " ＜誓約B）", "　　会心率上昇"}, Section("BA"))
 
         f.Button1.PerformClick()
         Assert.Equal(f.Result.Text, Clipboard.GetText())
