@@ -34,12 +34,13 @@ Friend Module FormTestHelpers
 
     ''' <summary>
     ''' Runs action while a timer looks after every modal form (MsgBox, ShowDialog) that it opens:
-    ''' onModal, if given, acts on the form, and then the form is closed. Returns each modal
-    ''' form's message (a MsgBox's text, else the form's title) in the order they opened.
+    ''' onModal, if given, acts on the form, and then the form is closed. Forms already open (the
+    ''' dialog an outer call is operating) are left alone. Returns each modal form's message (a
+    ''' MsgBox's text, else the form's title) in the order they opened.
     ''' </summary>
     Function Modals(action As Action, Optional onModal As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
-        Dim done As New HashSet(Of Form)
+        Dim done As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()

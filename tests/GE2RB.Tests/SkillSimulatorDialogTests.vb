@@ -20,32 +20,6 @@ Public Class SkillSimulatorDialogTests
         work.Dispose()
     End Sub
 
-    ''' <summary>
-    ''' Modals for the message boxes a dialog opens while it is operated: the forms open before
-    ''' (the dialog itself) are left alone. Returns the messages.
-    ''' </summary>
-    Shared Function Inner(action As Action) As List(Of String)
-        Dim known = Application.OpenForms.Cast(Of Form)().ToList()
-        Dim seen As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal AndAlso Not known.Contains(o)).ToArray()
-                    known.Add(m)
-                    Dim text = m.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    seen.Add(If(text Is Nothing, m.Text, CStr(text.GetValue(m))))
-                    m.Close()
-                Next
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
-        Return seen
-    End Function
-
     ''' <summary>Opens a dialog from its menu item and runs use on it; returns every modal's message.</summary>
     Shared Function Dialog(Of T As Form)(item As ToolStripMenuItem, use As Action(Of T)) As List(Of String)
         Return Modals(Sub() item.PerformClick(), Sub(d) use(CType(d, T)))
@@ -101,9 +75,9 @@ Public Class SkillSimulatorDialogTests
             Sub(w)
                 Pick(w.rank, "1")
                 Pick(w.base_jinki, "鉄刃")
-                said.AddRange(Inner(Sub() w.Button1.PerformClick()))
+                said.AddRange(Modals(Sub() w.Button1.PerformClick()))
                 w.customName.Text = "鉄刃真"
-                said.AddRange(Inner(Sub() w.Button1.PerformClick()))
+                said.AddRange(Modals(Sub() w.Button1.PerformClick()))
             End Sub)
         Assert.Equal({"神機登録画面"}, opened)
         Assert.Equal({"固有の名前を入力してください", "登録しました"}, said)
@@ -207,7 +181,7 @@ Public Class SkillSimulatorDialogTests
         Dialog(Of full_set)(f.複合スキル登録ToolStripMenuItem1,
             Sub(s)
                 s.TextBox1.Text = "鉄壁" : s.TextBox2.Text = "防御力UP" : s.TextBox3.Text = "攻撃力UP" : s.TextBox7.Text = "-1"
-                said = Inner(Sub() s.Button1.PerformClick())
+                said = Modals(Sub() s.Button1.PerformClick())
                 shown = Column(s.DataGridView1, 0)
             End Sub)
         Assert.Empty(said)
@@ -223,7 +197,7 @@ Public Class SkillSimulatorDialogTests
                 m.Button1.PerformClick()
                 names = Column(m.DataGridView1, 2)
                 colours = {3, 4, 5, 6}.Select(Function(c) m.DataGridView1(c, 2).Style.BackColor).ToArray()
-                said = Inner(Sub() ClickCell(m.DataGridView1, 4, 1))
+                said = Modals(Sub() ClickCell(m.DataGridView1, 4, 1))
             End Sub)
         Assert.Equal({"最初の任務", "雪原の任務", "連戦の任務", "特務の任務"}, names)
         Assert.Equal({Drawing.Color.LightCoral, Drawing.Color.LightBlue, Drawing.Color.Khaki, Drawing.Color.Plum}, colours)
@@ -262,7 +236,7 @@ Public Class SkillSimulatorDialogTests
                     Pick(w.rank, part(1))
                     Pick(w.base_jinki, part(2))
                     w.customName.Text = part(3)
-                    Inner(Sub() w.Button1.PerformClick())
+                    Modals(Sub() w.Button1.PerformClick())
                 Next
             End Sub)
         Assert.Equal("スナイパー,長銃零,3,90,140,－,－,◎,－,攻撃力UP,2,移動速度,3,,,,,【カスタム神機】,合成", Lines("db/gun.csv").Last())
@@ -313,7 +287,7 @@ Public Class SkillSimulatorDialogTests
             Sub(s)
                 For Each c In cases   ' name, skill 1, skill 2, shift 1, shift 2
                     s.TextBox1.Text = c(0) : s.TextBox2.Text = c(1) : s.TextBox3.Text = c(2) : s.TextBox6.Text = c(3) : s.TextBox7.Text = c(4)
-                    said.AddRange(Inner(Sub() s.Button1.PerformClick()))
+                    said.AddRange(Modals(Sub() s.Button1.PerformClick()))
                 Next
             End Sub)
         Assert.Equal(cases.Select(Function(c) c(5)), said)

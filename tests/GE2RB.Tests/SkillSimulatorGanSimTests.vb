@@ -47,23 +47,14 @@ Public Class SkillSimulatorGanSimTests
         Dim opened = Modals(Sub() f.スキル一式逆引きToolStripMenuItem.PerformClick(),
                             Sub(dialog)
                                 Dim g As GE2RB_SkillSimulator.gan_Sim = dialog
-                                ' A timer does not tick while its own tick waits, so the dialog that
-                                ' gan_Sim opens is looked after by a timer of its own.
-                                Dim t As New Timer With {.Interval = 50}
-                                AddHandler t.Tick,
-                                    Sub()
-                                        For Each x In Application.OpenForms.OfType(Of GE2RB_SkillSimulator.exclude_weapon)().ToArray()
-                                            t.Stop()
-                                            x.TabControl1.SelectedTab = x.TabPage3  ' 銃身
-                                            Pick(x.ComboBox2, "スナイパー")
-                                            x.CheckedListBox2.SetItemChecked(x.CheckedListBox2.Items.IndexOf("長銃"), False)
-                                            x.Button2.PerformClick()
-                                            x.Close()
-                                        Next
-                                    End Sub
-                                t.Start()
-                                g.Button2.PerformClick()
-                                t.Dispose()
+                                Modals(Sub() g.Button2.PerformClick(),
+                                       Sub(dialog2)
+                                           Dim x As GE2RB_SkillSimulator.exclude_weapon = dialog2
+                                           x.TabControl1.SelectedTab = x.TabPage3  ' 銃身
+                                           Pick(x.ComboBox2, "スナイパー")
+                                           x.CheckedListBox2.SetItemChecked(x.CheckedListBox2.Items.IndexOf("長銃"), False)
+                                           x.Button2.PerformClick()
+                                       End Sub)
                                 saved = File.ReadAllLines("db/set/exclude/exclude_sniper.csv", Encoding.GetEncoding(932))
                                 found = Search(g)
                             End Sub)

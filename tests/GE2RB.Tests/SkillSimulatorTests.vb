@@ -37,7 +37,7 @@ Public Class SkillSimulatorTests
 
     ''' <summary>
     ''' マイセット > 現在のセットを登録する: types name and presses 登録. The dialog's own MsgBox opens
-    ''' inside the first watcher's tick, so a second watcher closes it (and sees the dialog too).
+    ''' inside the first watcher's tick, so a second watcher closes it.
     ''' </summary>
     Function Register(name As String) As String()
         Dim said As List(Of String) = Nothing
@@ -47,7 +47,7 @@ Public Class SkillSimulatorTests
                 d.TextBox1.Text = name
                 said = Modals(Sub() d.submit.PerformClick())
             End Sub)
-        Return opened.Concat(said.Except(opened)).ToArray()
+        Return opened.Concat(said).ToArray()
     End Function
 
     Function Chosen() As String()
