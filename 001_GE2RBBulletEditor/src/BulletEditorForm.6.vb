@@ -118,6 +118,7 @@ Partial Public Class BulletEditorForm
             sw.Flush()
             sw.Close()
             MsgBox("登録しました")
+            Bullet_list_Click(sender, e)
 
         ElseIf Bullet_name.Text = "" Then
             MsgBox("バレット名を入力してください")

@@ -83,6 +83,9 @@ Partial Public Class Form1
 
 
         myset_method()
+        unit_Click(sender, e)
+        parts1_Click(sender, e)
+        parts2_Click(sender, e)
 
         'BA関連
         ba_category.Items.Clear()

@@ -195,6 +195,7 @@ Partial Public Class Form1
         Dim form As New myset
         form.ShowDialog(Me)
         form.Dispose()
+        myset_method()
     End Sub
 
 #End Region
@@ -235,9 +236,9 @@ Partial Public Class Form1
                 shield_skill.Items.Clear()
                 shield.Text = line_array(16)
 
-                ' The saved value is added to the list so it can be shown even when the list has
-                ' not been loaded. The Click handlers clear the list, which drops these extra
-                ' items.
+                ' The saved value is added to the list so it can be shown. Where the list already
+                ' holds it, this is a repeat; the Click handlers clear the list, which drops these
+                ' extra items.
                 unit.Items.Add(line_array(23))
                 unit.Text = line_array(23)
                 parts1.Items.Add(line_array(24))
@@ -335,9 +336,9 @@ Partial Public Class Form1
         gun.Items.Clear()
         shield.Items.Clear()
 
-        unit.Items.Clear()
-        parts1.Items.Clear()
-        parts2.Items.Clear()
+        unit_Click(sender, e)
+        parts1_Click(sender, e)
+        parts2_Click(sender, e)
         ba.SelectedIndex = -1
 
         genre_sword.Text = "すべて"

@@ -139,6 +139,7 @@ Public Class BulletEditorTests
         Pick("BulletBox1", "威力＋")
         Stage(2, "1", "火 S", "装飾：花火")
         Register("A", "10")
+        Assert.Equal({"攻撃弾：A　　OP:10"}, ItemsOf(f.Bullet_list))
 
         Pick("gun_category", "スナイパー")
         Assert.Empty(ItemsOf(f.Bullet_list))

@@ -70,6 +70,9 @@ Public Class SkillSimulatorTests
         Assert.Equal({"長銃", "長銃改", "大砲", "連射銃", "散弾銃"}, ItemsOf(f.gun))
         Assert.Equal({"小盾", "小盾改", "中盾", "大盾"}, ItemsOf(f.shield))
         Assert.Equal({"セットA"}, ItemsOf(f.myset))
+        Assert.Equal({"攻撃ユニット", "防御ユニット"}, ItemsOf(f.unit))
+        Assert.Equal({"攻撃パーツ", "体力パーツ"}, ItemsOf(f.parts1))
+        Assert.Equal({"攻撃パーツ", "体力パーツ"}, ItemsOf(f.parts2))
         Assert.Equal("ショートブレード", f.ba_category.Text)
         Assert.Equal({"疾風斬り", "回転斬り"}, ItemsOf(f.ba))
     End Sub
@@ -132,7 +135,10 @@ Public Class SkillSimulatorTests
         f.clear.PerformClick()
         Assert.Equal("", f.Result.Text)
         Assert.Equal({"すべて", "", "すべて", "", "すべて", "", "", "", ""}, Chosen())
-        Assert.Empty(ItemsOf(f.unit))
+        For Each list In {f.unit, f.parts1, f.parts2}
+            Assert.Equal(2, list.Items.Count)
+            Assert.Equal(-1, list.SelectedIndex)
+        Next
         Assert.Equal({"", "ショートブレード"}, {f.ba.Text, f.ba_category.Text})
         Assert.Equal({"疾風斬り", "回転斬り"}, ItemsOf(f.ba))
         Assert.Equal(7, f.sword.Items.Count)
@@ -153,6 +159,7 @@ Public Class SkillSimulatorTests
         Dim saved = Chosen(), result = f.Result.Text
         Assert.Equal({"現在のセットを登録する", "登録しました"}, Register("セットA"))
         Assert.Equal("1,セットA,鉄刃改,ショートブレード,,,,,,長銃改,スナイパー,,,,,,小盾改,バックラー,,,,,,防御ユニット,攻撃パーツ,体力パーツ", Assert.Single(SavedRows()))
+        Assert.Equal({"セットA"}, ItemsOf(f.myset))
 
         Pick(f.genre_sword, "ロングブレード")
         Choose(f.sword, "炎刃")
