@@ -91,6 +91,7 @@ Partial Class BulletEditorForm
     Private Sub gun_category_SelectedIndexChanged(sender As Object, e As EventArgs) Handles gun_category.SelectedIndexChanged
         'UI初期化
         clear_window()
+        Bullet_category.Text = "攻撃弾"
 
         ' Stage 1's bullet choice is emptied, since its entries depended on the previous weapon.
         Bullet1.Items.Clear()
@@ -105,8 +106,6 @@ Partial Class BulletEditorForm
         category6.Items.Clear()
         category7.Items.Clear()
         category8.Items.Clear()
-
-        Bullet_category.Text = "攻撃"
 
         'データセットの読み込み
         Dim i As Integer = 0
@@ -304,9 +303,8 @@ Partial Class BulletEditorForm
 
         BulletBox1.Items.Clear()
         BulletBox1.Items.Add("")
-        ' Substring(0, 2) needs Bullet1.Text to have at least two characters. Shorter text throws
-        ' before the box list is built. Bullets starting with "装飾" get only the blank entry.
-        If Bullet1.Text.Substring(0, 2) = "装飾" Then
+        ' Bullets starting with "装飾" get only the blank entry.
+        If Mid(Bullet1.Text, 1, 2) = "装飾" Then
 
         Else
             i = 0
@@ -351,7 +349,7 @@ Partial Class BulletEditorForm
 
         BulletBox2.Items.Clear()
         BulletBox2.Items.Add("")
-        If Bullet2.Text.Substring(0, 2) = "装飾" Then
+        If Mid(Bullet2.Text, 1, 2) = "装飾" Then
 
         Else
             i = 0
@@ -396,7 +394,7 @@ Partial Class BulletEditorForm
 
         bb3.Items.Clear()
         bb3.Items.Add("")
-        If Bullet3.Text.Substring(0, 2) = "装飾" Then
+        If Mid(Bullet3.Text, 1, 2) = "装飾" Then
 
         Else
             i = 0
@@ -438,7 +436,7 @@ Partial Class BulletEditorForm
 
         BulletBox4.Items.Clear()
         BulletBox4.Items.Add("")
-        If Bullet4.Text.Substring(0, 2) = "装飾" Then
+        If Mid(Bullet4.Text, 1, 2) = "装飾" Then
 
         Else
             i = 0

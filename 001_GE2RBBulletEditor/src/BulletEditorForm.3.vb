@@ -44,7 +44,7 @@ Partial Public Class BulletEditorForm
         ' The leading empty item lets the user choose no attachment.
         AttachmentSelector5.Items.Add("")
         '弾選択！=装飾
-        If Bullet5.Text.Substring(0, 2) <> "装飾" Then
+        If Mid(Bullet5.Text, 1, 2) <> "装飾" Then
             '後付コンボボックスの項目
             i = 0
             While i < BB_COUNT
@@ -92,7 +92,7 @@ Partial Public Class BulletEditorForm
         AttachmentSelector6.Items.Clear() '後付装飾初期化
         AttachmentSelector6.Items.Add("")
         '弾選択！=装飾
-        If Bullet6.Text.Substring(0, 2) <> "装飾" Then
+        If Mid(Bullet6.Text, 1, 2) <> "装飾" Then
             '後付コンボボックスの項目
             i = 0
             While i < BB_COUNT
@@ -137,7 +137,7 @@ Partial Public Class BulletEditorForm
         AttachmentSelector7.Items.Clear() '後付装飾初期化
         AttachmentSelector7.Items.Add("")
         '弾選択！=装飾
-        If Bullet7.Text.Substring(0, 2) <> "装飾" Then
+        If Mid(Bullet7.Text, 1, 2) <> "装飾" Then
             '後付コンボボックスの項目
             i = 0
             While i < BB_COUNT
@@ -293,6 +293,7 @@ Partial Public Class BulletEditorForm
 
         If connect2.Text = "固定" Then
             ' A fixed stage fires on a button press instead of from a parent stage.
+            joken2.Items.Clear()
             joken2.Items.Add("ボタンを押したら")
             joken2.Text = "ボタンを押したら"
             connect_flag = 2
@@ -534,6 +535,7 @@ Partial Public Class BulletEditorForm
             joken3.Text = connect3.Text & "と同時に"
         End If
         If connect3.Text = "固定" Then
+            joken3.Items.Clear()
             joken3.Items.Add("ボタンを押したら")
             joken3.Text = "ボタンを押したら"
             connect_flag = 3

@@ -97,6 +97,7 @@ Partial Public Class BulletEditorForm
 
         ' A fixed slot's only trigger is the button press.
         If connect4.Text = "固定" Then
+            joken4.Items.Clear()
             joken4.Items.Add("ボタンを押したら")
             joken4.Text = "ボタンを押したら"
             ' Records that slot 4 is the latest fixed slot.
@@ -266,6 +267,7 @@ Partial Public Class BulletEditorForm
         ' When slot 5 is fixed, slots 6 to 8 may only attach to slot 5 or later, and connect_flag
         ' becomes 5.
         If connect5.Text = "固定" Then
+            joken5.Items.Clear()
             joken5.Items.Add("ボタンを押したら")
 
             joken5.Text = "ボタンを押したら"
@@ -406,6 +408,7 @@ Partial Public Class BulletEditorForm
         End If
 
         If connect6.Text = "固定" Then
+            joken6.Items.Clear()
             joken6.Items.Add("ボタンを押したら")
             joken6.Text = "ボタンを押したら"
             connect_flag = 6

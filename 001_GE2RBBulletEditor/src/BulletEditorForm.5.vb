@@ -47,6 +47,7 @@ Partial Public Class BulletEditorForm
 
             ' 固定 means no parent, so the only trigger offered is the button press.
             If connect7.Text = "固定" Then
+                joken7.Items.Clear()
                 joken7.Items.Add("ボタンを押したら")
                 joken7.Text = "ボタンを押したら"
                 connect_flag = 7
@@ -184,6 +185,7 @@ Partial Public Class BulletEditorForm
 
             ' No later slot depends on slot 8, so no parent list is rebuilt here.
             If connect8.Text = "固定" Then
+                joken8.Items.Clear()
                 joken8.Items.Add("ボタンを押したら")
                 joken8.Text = "ボタンを押したら"
                 connect_flag = 8
@@ -248,9 +250,8 @@ Partial Public Class BulletEditorForm
         ' The blank first entry lets the option be left empty.
         BulletBox8.Items.Add("")
 
-        ' Decoration bullets, whose text starts with 装飾, get only the blank option. Bullet8.Text
-        ' needs at least two characters here, or Substring throws.
-        If Bullet8.Text.Substring(0, 2) = "装飾" Then
+        ' Decoration bullets, whose text starts with 装飾, get only the blank option.
+        If Mid(Bullet8.Text, 1, 2) = "装飾" Then
         Else
 
 

@@ -15,22 +15,24 @@ Partial Public Class BulletEditorForm
         unused_name = True
 
         ' A file holding only the header leaves line as Nothing, and the loop never runs.
-        Do Until IsNothing(line)
+        Try
+            Do Until IsNothing(line)
 
-            Dim data() As String = line.Split(","c)
+                Dim data() As String = line.Split(","c)
 
-            ' The name is checked against every row whatever its weapon type, so a name can be
-            ' registered only once in the whole file. The match is exact and case-sensitive.
-            If data(1) = Bullet_name.Text Then
-                unused_name = False
-            End If
+                ' The name is checked against every row whatever its weapon type, so a name can be
+                ' registered only once in the whole file. The match is exact and case-sensitive.
+                If data(1) = Bullet_name.Text Then
+                    unused_name = False
+                End If
 
-            line = sr.ReadLine()
-        Loop
-
-        ' The reader is closed before the writer opens the same file, since the writer needs
-        ' write access to it.
-        sr.Close()
+                line = sr.ReadLine()
+            Loop
+        Finally
+            ' The reader is closed before the writer opens the same file, since the writer needs
+            ' write access to it.
+            sr.Close()
+        End Try
 
 
         ' When both name and OP are empty, only the name message is shown. The duplicate

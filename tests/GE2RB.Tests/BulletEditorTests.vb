@@ -79,6 +79,10 @@ Public Class BulletEditorTests
         For n = 1 To 8
             Assert.Equal({"回復 S"}, ItemsOf(Combo("category" & n)))
         Next
+        Pick("gun_category", "スナイパー")
+        Assert.Equal("攻撃弾", f.Bullet_category.Text)
+        Assert.Equal(16, f.category1.Items.Count)
+        Assert.Equal({"", "火 M"}, ItemsOf(f.category2))
     End Sub
 
     <Fact>
@@ -95,6 +99,7 @@ Public Class BulletEditorTests
 
         Pick("connect3", "2")
         Pick("connect3", "固定")
+        Assert.Equal({"ボタンを押したら"}, ItemsOf(f.joken3))
         Assert.Equal({"固定", "3"}, ItemsOf(f.connect4))
         Assert.Equal({"固定", "7", "6", "5", "4", "3"}, ItemsOf(f.connect8))
 
