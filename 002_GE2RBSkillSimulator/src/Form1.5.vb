@@ -21,33 +21,35 @@ Partial Public Class Form1
 
         ' Every row whose column 1 equals the shown shield name adds its skills. A row needs at
         ' least 16 fields, or reading column 15 throws.
-        While Not IsNothing(line)
-            data = line.Split(CChar(","))
+        Try
+            While Not IsNothing(line)
+                data = line.Split(CChar(","))
 
-            If shield.Text = data(1) Then
-                ' Columns 8, 10, 12 and 14 hold skill names, and the column after each holds its
-                ' level, giving items like "name Lv3". An empty name skips that pair.
-                If data(8) <> "" Then
-                    shield_skill.Items.Add(data(8) & " Lv" & data(9))
+                If shield.Text = data(1) Then
+                    ' Columns 8, 10, 12 and 14 hold skill names, and the column after each holds its
+                    ' level, giving items like "name Lv3". An empty name skips that pair.
+                    If data(8) <> "" Then
+                        shield_skill.Items.Add(data(8) & " Lv" & data(9))
+                    End If
+
+                    If data(10) <> "" Then
+                        shield_skill.Items.Add(data(10) & " Lv" & data(11))
+                    End If
+
+                    If data(12) <> "" Then
+                        shield_skill.Items.Add(data(12) & " Lv" & data(13))
+                    End If
+
+                    If data(14) <> "" Then
+                        shield_skill.Items.Add(data(14) & " Lv" & data(15))
+                    End If
                 End If
 
-                If data(10) <> "" Then
-                    shield_skill.Items.Add(data(10) & " Lv" & data(11))
-                End If
-
-                If data(12) <> "" Then
-                    shield_skill.Items.Add(data(12) & " Lv" & data(13))
-                End If
-
-                If data(14) <> "" Then
-                    shield_skill.Items.Add(data(14) & " Lv" & data(15))
-                End If
-            End If
-
-            line = sr.ReadLine
-        End While
-
-        sr.Close()
+                line = sr.ReadLine
+            End While
+        Finally
+            sr.Close()
+        End Try
 
         ' This runs after the CSV skills are listed, so the duplicate pass below also covers
         ' anything this call adds.

@@ -197,15 +197,18 @@ Public Class category_reverse
         Dim row_c As Integer
         ReDim csvline_mod(100)
         row_c = 0
-        Do Until IsNothing(csvline)
-            csvline_mod = csvline.Split(",")
-            If csvline_mod(0) = category_sub.Text And csvline_mod(3) = series.Text Then
-                weaponList.Items.Add(csvline_mod(1))
-            End If
+        Try
+            Do Until IsNothing(csvline)
+                csvline_mod = csvline.Split(",")
+                If csvline_mod(0) = category_sub.Text And csvline_mod(3) = series.Text Then
+                    weaponList.Items.Add(csvline_mod(1))
+                End If
 
-            csvline = sr.ReadLine
-        Loop
-        sr.Close()
+                csvline = sr.ReadLine
+            Loop
+        Finally
+            sr.Close()
+        End Try
     End Sub
 
     ''' <summary>

@@ -28,15 +28,17 @@ Public Class custom_read
             ' Nothing ends the loop at end of file.
             line = sr.ReadLine()
 
-            While IsNothing(line) = False
-                Dim split() As String = line.Split(","c)
-                ' Skill names sit in every second column from 10, e.g. 10, 12, 14, 16; a row with
-                ' fewer than 17 fields throws.
-                ListBox1.Items.Add("【" + split(0) + "】 " + split(1) + " Rank" + split(2) + "スキル：" + split(10) + "," + split(12) + "," + split(14) + "," + split(16))
-                line = sr.ReadLine()
-            End While
-
-            sr.Close()
+            Try
+                While IsNothing(line) = False
+                    Dim split() As String = line.Split(","c)
+                    ' Skill names sit in every second column from 10, e.g. 10, 12, 14, 16; a row with
+                    ' fewer than 17 fields throws.
+                    ListBox1.Items.Add("【" + split(0) + "】 " + split(1) + " Rank" + split(2) + "スキル：" + split(10) + "," + split(12) + "," + split(14) + "," + split(16))
+                    line = sr.ReadLine()
+                End While
+            Finally
+                sr.Close()
+            End Try
         ElseIf ComboBox1.Text = "銃身" Then
 
             Dim sr As New StreamReader("custom/gun.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
@@ -78,7 +80,7 @@ Public Class custom_read
 
             While IsNothing(line) = False
                 Dim split() As String = line.Split(","c)
-                If ListBox1.SelectedItem = ("【" + split(0) + "】 " + split(1) + " Rank" + split(2) + "スキル：" + split(8) + "," + split(10) + "," + split(12) + "," + split(14)) Then
+                If ListBox1.SelectedItem = ("【" + split(0) + "】 " + split(1) + " Rank" + split(2) + "スキル：" + split(10) + "," + split(12) + "," + split(14) + "," + split(16)) Then
 
                 End If
                 line = sr.ReadLine()

@@ -73,7 +73,7 @@ Public Class jinki_data
     Public Function Skill_check(ByVal skill_name As String, ByVal skill_lv As String)
         Dim temp As Boolean = False
 
-        For i As Integer = 0 To 15
+        For i As Integer = 0 To 16
             If Jinki_Skill(i, 0) = skill_name Then
                 If Integer.Parse(Jinki_Skill(i, 1)) >= Integer.Parse(skill_lv) Then temp = True
             End If
