@@ -427,7 +427,7 @@ Public Class mission
                 While (IsNothing(str) = False)
                     str2 = str.Split(",")
 
-                    If str2(0) = oneCell.Value Then
+                    If str <> "" And str2(0) = oneCell.Value Then
                         ' Fields 2 to 5 are attack element, weak element, breakable parts and
                         ' materials, so matching lines need at least 6 fields.
                         MsgBox(oneCell.Value & Environment.NewLine & "攻撃属性：" & str2(2) & Environment.NewLine & "弱点属性：" & str2(3) & Environment.NewLine & "結合崩壊：" & str2(4) & Environment.NewLine & Environment.NewLine & "素材名：" & str2(5))

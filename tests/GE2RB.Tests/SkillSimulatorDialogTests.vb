@@ -192,12 +192,14 @@ Public Class SkillSimulatorDialogTests
     <Fact>
     Sub MissionList_ColoursMonstersByElement_AndAClickOnOneShowsItsDetails()
         Dim names As String() = Nothing, colours As Drawing.Color() = Nothing, said As List(Of String) = Nothing
+        IO.File.AppendAllText("db/mission/aragami.csv", vbCrLf, SJIS)   ' a blank line
         Dialog(Of mission)(f.ミッション一覧ToolStripMenuItem,
             Sub(m)
                 m.Button1.PerformClick()
                 names = Column(m.DataGridView1, 2)
                 colours = {3, 4, 5, 6}.Select(Function(c) m.DataGridView1(c, 2).Style.BackColor).ToArray()
                 said = Modals(Sub() ClickCell(m.DataGridView1, 4, 1))
+                said.AddRange(Modals(Sub() ClickCell(m.DataGridView1, 4, 0)))   ' an empty monster cell
             End Sub)
         Assert.Equal({"最初の任務", "雪原の任務", "連戦の任務", "特務の任務"}, names)
         Assert.Equal({Drawing.Color.LightCoral, Drawing.Color.LightBlue, Drawing.Color.Khaki, Drawing.Color.Plum}, colours)
