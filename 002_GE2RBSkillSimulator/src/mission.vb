@@ -307,8 +307,8 @@ Public Class mission
 
                 For II = 0 To DataGridView1.RowCount - 1
                     For I = 0 To DataGridView1.ColumnCount - 1
-                        ' The last row and the last column (Remarks) are never coloured.
-                        If II <> (DataGridView1.RowCount - 1) Then
+                        ' The new-record row and the last column (Remarks) are never coloured.
+                        If Not DataGridView1.Rows(II).IsNewRow Then
                             If I <> (DataGridView1.ColumnCount - 1) Then
 
                                 If DataGridView1(I, II).Value = str2(0) Then
