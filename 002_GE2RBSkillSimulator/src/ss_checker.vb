@@ -47,9 +47,10 @@ Public Class ss_checker
 
     ''' <summary>
     ''' Each branch differs only in the expected file name and the highest field index it reads.
-    ''' With no category chosen, no branch runs.
+    ''' With no category or no file chosen, nothing runs.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If pass = "" Then Exit Sub
         'Start error check if the weapon type is selected
         If category.Text = "刀身データ" Then
             '===============================Sword checking process====================================================

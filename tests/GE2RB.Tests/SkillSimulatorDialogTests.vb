@@ -95,6 +95,8 @@ Public Class SkillSimulatorDialogTests
         Dialog(Of ss_checker)(f.データ検証ToolStripMenuItem,
             Sub(c)
                 Pick(c.category, "刀身データ")
+                c.Button2.PerformClick()   ' no file chosen yet
+                results.Add(c.Label2.Text)
                 For Each file In {"db/sword.csv", "bad/sword.csv", "db/gun.csv"}
                     c.pass = Path.GetFullPath(file)   ' what the file dialog's OK sets
                     c.Label1.Text = Path.GetFileName(file)
@@ -102,7 +104,7 @@ Public Class SkillSimulatorDialogTests
                     results.Add(c.Label2.Text)
                 Next
             End Sub)
-        Assert.Equal({"正常なデータです", "異常データです。3行目", "異常データです。"}, results)
+        Assert.Equal({"", "正常なデータです", "異常データです。3行目", "異常データです。"}, results)
     End Sub
 
     <Fact>
