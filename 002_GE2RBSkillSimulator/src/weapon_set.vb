@@ -392,6 +392,7 @@ Public Class weapon_set
     ''' binding, so the sum is written back as a number.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If Plus.Text = "" Then Exit Sub
         If genre.Text = "ショートブレード" Or genre.Text = "ロングブレード" Or genre.Text = "バスターブレード" Or genre.Text = "ブーストハンマー" Or genre.Text = "チャージスピア" Or genre.Text = "ヴァリアントサイズ" Then
             ' Only melee items get the "+N" suffix on the name.
             customName.Text = customName.Text & " +" & Plus.Text

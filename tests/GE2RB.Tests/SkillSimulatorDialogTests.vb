@@ -75,6 +75,7 @@ Public Class SkillSimulatorDialogTests
             Sub(w)
                 Pick(w.rank, "1")
                 Pick(w.base_jinki, "鉄刃")
+                w.Button2.PerformClick()   ' bonus left empty: nothing to add
                 said.AddRange(Modals(Sub() w.Button1.PerformClick()))
                 w.customName.Text = "鉄刃真"
                 said.AddRange(Modals(Sub() w.Button1.PerformClick()))
