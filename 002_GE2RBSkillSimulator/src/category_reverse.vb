@@ -75,12 +75,14 @@ Public Class category_reverse
             csvline = sr.ReadLine
             csvline = sr.ReadLine
             Dim row_c As Integer
-            ' ReDim(100) gives 101 slots, indexes 0 to 100. Slots with no match stay Nothing.
+            ' ReDim(100) gives 101 slots, indexes 0 to 100, grown below when more rows match.
+            ' Slots with no match stay Nothing.
             ReDim series_sw(100)
             row_c = 0
             Do Until IsNothing(csvline)
                 csvline_mod = csvline.Split(",")
                 If csvline_mod(0) = category_sub.Text Then
+                    If row_c > UBound(series_sw) Then ReDim Preserve series_sw(row_c)
                     series_sw(row_c) = csvline_mod(3)
                     row_c += 1
                 End If
@@ -116,6 +118,7 @@ Public Class category_reverse
             Do Until IsNothing(csv_c)
                 csvline_mod2 = csv_c.Split(",")
                 If csvline_mod2(0) = category_sub.Text Then
+                    If row_c > UBound(series_gn) Then ReDim Preserve series_gn(row_c)
                     series_gn(row_c) = csvline_mod2(3)
                     row_c += 1
                 End If
@@ -147,6 +150,7 @@ Public Class category_reverse
             Do Until IsNothing(csv_c)
                 csvline_mod2 = csv_c.Split(",")
                 If csvline_mod2(0) = category_sub.Text Then
+                    If row_c > UBound(series_sh) Then ReDim Preserve series_sh(row_c)
                     series_sh(row_c) = csvline_mod2(3)
                     row_c += 1
                 End If

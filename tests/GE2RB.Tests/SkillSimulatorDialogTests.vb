@@ -219,6 +219,14 @@ Public Class SkillSimulatorDialogTests
     End Sub
 
     <Fact>
+    Sub CategoryReverse_ListsEachSeriesOfTheTypeOnce_AlsoPastAHundredRows()
+        Write("db/series_data/sword_series_data.csv", {"h"}.Concat(Enumerable.Range(0, 102).Select(Function(i) "ショートブレード,刃" & i & ",1,S" & i Mod 2)).ToArray())
+        Dim found As String() = Nothing
+        Dialog(Of category_reverse)(f.カテゴリ逆引きToolStripMenuItem1, Sub(c) found = ItemsOf(c.series))
+        Assert.Equal({"S0", "S1"}, found)
+    End Sub
+
+    <Fact>
     Sub OfficialSiteAndVersionLink_HandTheirAddressesToTheBrowser()
         Dim opened As List(Of String) = Nothing
         Dim addresses = Browsed(
