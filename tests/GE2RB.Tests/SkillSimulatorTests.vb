@@ -200,6 +200,15 @@ Public Class SkillSimulatorTests
     End Sub
 
     <Fact>
+    Sub OriginBox_ListsTheShieldsEarlierForms()
+        File.AppendAllText("db/shield.csv", vbCrLf & "バックラー,小盾真,3,70,◎,－,－,－,防御力UP,3,,,,,,,,小盾改", Encoding.GetEncoding(932))
+        Start()
+        f.CheckBox2.Checked = True
+        Choose(f.shield, "小盾真")
+        Assert.Contains("[Rank2 小盾改]", f.Result.Text)
+    End Sub
+
+    <Fact>
     Sub Caps_MarkTheLevelsOverEachSkillsCap()
         Start()
         Choose(f.sword, "炎刃")
