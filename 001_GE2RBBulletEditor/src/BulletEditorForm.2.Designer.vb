@@ -1,14 +1,14 @@
 Partial Class BulletEditorForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents BulletBox8 As System.Windows.Forms.ComboBox
+    Friend WithEvents bb8 As System.Windows.Forms.ComboBox
     Friend WithEvents Bullet5 As System.Windows.Forms.ComboBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents connect5 As System.Windows.Forms.ComboBox
-    Friend WithEvents OperationTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Bullet_OP As System.Windows.Forms.TextBox
     Friend WithEvents joken8 As System.Windows.Forms.ComboBox
-    Friend WithEvents ZValueBox8 As System.Windows.Forms.TextBox
-    Friend WithEvents YValueBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents z_8 As System.Windows.Forms.TextBox
+    Friend WithEvents y_8 As System.Windows.Forms.TextBox
     Friend WithEvents category5 As System.Windows.Forms.ComboBox
     Friend WithEvents Bullet6 As System.Windows.Forms.ComboBox
     Friend WithEvents connect8 As System.Windows.Forms.ComboBox
@@ -22,10 +22,10 @@ Partial Class BulletEditorForm
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents joken1 As System.Windows.Forms.ComboBox
-    Friend WithEvents BulletBox1 As System.Windows.Forms.ComboBox
-    Friend WithEvents ZValueBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents YValueBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents XValueBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents bb1 As System.Windows.Forms.ComboBox
+    Friend WithEvents z_1 As System.Windows.Forms.TextBox
+    Friend WithEvents y_1 As System.Windows.Forms.TextBox
+    Friend WithEvents x_1 As System.Windows.Forms.TextBox
     Friend WithEvents category1 As System.Windows.Forms.ComboBox
     Friend WithEvents Bullet1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
@@ -33,13 +33,13 @@ Partial Class BulletEditorForm
     Friend WithEvents Label As System.Windows.Forms.Label
     Friend WithEvents gun_category As System.Windows.Forms.ComboBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents AttachmentSelector7 As System.Windows.Forms.ComboBox
+    Friend WithEvents bb7 As System.Windows.Forms.ComboBox
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents joken5 As System.Windows.Forms.ComboBox
-    Friend WithEvents AttachmentSelector5 As System.Windows.Forms.ComboBox
-    Friend WithEvents ZValueBox5 As System.Windows.Forms.TextBox
-    Friend WithEvents YValueBox5 As System.Windows.Forms.TextBox
-    Friend WithEvents XValueBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents bb5 As System.Windows.Forms.ComboBox
+    Friend WithEvents z_5 As System.Windows.Forms.TextBox
+    Friend WithEvents y_5 As System.Windows.Forms.TextBox
+    Friend WithEvents x_5 As System.Windows.Forms.TextBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents OperationLabel8 As System.Windows.Forms.Label
     Friend WithEvents OperationLabel7 As System.Windows.Forms.Label
@@ -53,10 +53,10 @@ Partial Class BulletEditorForm
     Friend WithEvents Bullet_list As System.Windows.Forms.ComboBox
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents バレット管理画面ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZValueBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents z_7 As System.Windows.Forms.TextBox
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
-    Friend WithEvents YValueBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents XValueBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents y_7 As System.Windows.Forms.TextBox
+    Friend WithEvents x_7 As System.Windows.Forms.TextBox
     Friend WithEvents category7 As System.Windows.Forms.ComboBox
     Friend WithEvents Bullet7 As System.Windows.Forms.ComboBox
     Friend WithEvents connect7 As System.Windows.Forms.ComboBox
@@ -65,22 +65,22 @@ Partial Class BulletEditorForm
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents joken6 As System.Windows.Forms.ComboBox
-    Friend WithEvents AttachmentSelector6 As System.Windows.Forms.ComboBox
-    Friend WithEvents ZValueBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents YValueBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents XValueBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents bb6 As System.Windows.Forms.ComboBox
+    Friend WithEvents z_6 As System.Windows.Forms.TextBox
+    Friend WithEvents y_6 As System.Windows.Forms.TextBox
+    Friend WithEvents x_6 As System.Windows.Forms.TextBox
     Friend WithEvents category6 As System.Windows.Forms.ComboBox
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
-    Friend WithEvents XValueBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents x_8 As System.Windows.Forms.TextBox
     Friend WithEvents category8 As System.Windows.Forms.ComboBox
     Friend WithEvents damage8 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents joken2 As System.Windows.Forms.ComboBox
-    Friend WithEvents BulletBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents BulletBox4 As System.Windows.Forms.ComboBox
-    Friend WithEvents ZValueBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents YValueBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents XValueBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents bb2 As System.Windows.Forms.ComboBox
+    Friend WithEvents bb4 As System.Windows.Forms.ComboBox
+    Friend WithEvents z_2 As System.Windows.Forms.TextBox
+    Friend WithEvents y_2 As System.Windows.Forms.TextBox
+    Friend WithEvents x_2 As System.Windows.Forms.TextBox
     Friend WithEvents category2 As System.Windows.Forms.ComboBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Bullet2 As System.Windows.Forms.ComboBox

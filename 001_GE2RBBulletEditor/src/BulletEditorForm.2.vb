@@ -301,8 +301,8 @@ Partial Class BulletEditorForm
         ' This runs after the loop, so the label already holds this stage's value.
         kosetuzoku_check()
 
-        BulletBox1.Items.Clear()
-        BulletBox1.Items.Add("")
+        bb1.Items.Clear()
+        bb1.Items.Add("")
         ' Bullets starting with "装飾" get only the blank entry.
         If Mid(Bullet1.Text, 1, 2) = "装飾" Then
 
@@ -312,7 +312,7 @@ Partial Class BulletEditorForm
                 ' The first stage accepts boxes restricted to "無し" or "初弾". Later stages accept
                 ' only "無し", so first-shot boxes never appear past stage 1.
                 If (gun_category.Text = bb_set(i, 0)) And (Bullet_category.Text = bb_set(i, 1)) And ((bb_set(i, 3) = "無し") Or (bb_set(i, 3) = "初弾")) Then
-                    BulletBox1.Items.Add(bb_set(i, 2))
+                    bb1.Items.Add(bb_set(i, 2))
                 End If
                 i = i + 1
             Loop
@@ -347,8 +347,8 @@ Partial Class BulletEditorForm
 
         kosetuzoku_check()
 
-        BulletBox2.Items.Clear()
-        BulletBox2.Items.Add("")
+        bb2.Items.Clear()
+        bb2.Items.Add("")
         If Mid(Bullet2.Text, 1, 2) = "装飾" Then
 
         Else
@@ -356,7 +356,7 @@ Partial Class BulletEditorForm
             Do While i < BB_COUNT
                 ' Only boxes with no restriction ("無し") are offered after stage 1.
                 If (gun_category.Text = bb_set(i, 0)) And (Bullet_category.Text = bb_set(i, 1)) And (bb_set(i, 3) = "無し") Then
-                    BulletBox2.Items.Add(bb_set(i, 2))
+                    bb2.Items.Add(bb_set(i, 2))
                 End If
                 i = i + 1
             Loop
@@ -434,15 +434,15 @@ Partial Class BulletEditorForm
 
         kosetuzoku_check()
 
-        BulletBox4.Items.Clear()
-        BulletBox4.Items.Add("")
+        bb4.Items.Clear()
+        bb4.Items.Add("")
         If Mid(Bullet4.Text, 1, 2) = "装飾" Then
 
         Else
             i = 0
             Do While i < BB_COUNT
                 If (gun_category.Text = bb_set(i, 0)) And (Bullet_category.Text = bb_set(i, 1)) And (bb_set(i, 3) = "無し") Then
-                    BulletBox4.Items.Add(bb_set(i, 2))
+                    bb4.Items.Add(bb_set(i, 2))
                 End If
                 i = i + 1
             Loop

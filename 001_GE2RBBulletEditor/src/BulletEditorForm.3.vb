@@ -40,9 +40,9 @@ Partial Public Class BulletEditorForm
         ' stages.
         Call kosetuzoku_check() '子弾を追加時に接続チェック
         '---後付装飾を取り付けたときの変更---
-        AttachmentSelector5.Items.Clear() '後付装飾初期化
+        bb5.Items.Clear() '後付装飾初期化
         ' The leading empty item lets the user choose no attachment.
-        AttachmentSelector5.Items.Add("")
+        bb5.Items.Add("")
         '弾選択！=装飾
         If Mid(Bullet5.Text, 1, 2) <> "装飾" Then
             '後付コンボボックスの項目
@@ -51,7 +51,7 @@ Partial Public Class BulletEditorForm
                 ' Attachments are listed only when the chosen bullet does not start with "装飾", and
                 ' only for rows matching both the weapon and bullet categories.
                 If gun_category.Text = bb_set(i, 0) And Bullet_category.Text = bb_set(i, 1) And bb_set(i, 3) = "無し" Then '後付装飾がある条件
-                    AttachmentSelector5.Items.Add(bb_set(i, 2))
+                    bb5.Items.Add(bb_set(i, 2))
                 End If
                 i += 1
             End While
@@ -89,15 +89,15 @@ Partial Public Class BulletEditorForm
         Call kosetuzoku_check() '子弾を追加時に接続チェック
 
         '---後付装飾を取り付けたときの変更---
-        AttachmentSelector6.Items.Clear() '後付装飾初期化
-        AttachmentSelector6.Items.Add("")
+        bb6.Items.Clear() '後付装飾初期化
+        bb6.Items.Add("")
         '弾選択！=装飾
         If Mid(Bullet6.Text, 1, 2) <> "装飾" Then
             '後付コンボボックスの項目
             i = 0
             While i < BB_COUNT
                 If gun_category.Text = bb_set(i, 0) And Bullet_category.Text = bb_set(i, 1) And bb_set(i, 3) = "無し" Then '後付装飾がある条件
-                    AttachmentSelector6.Items.Add(bb_set(i, 2))
+                    bb6.Items.Add(bb_set(i, 2))
                 End If
                 i += 1
             End While
@@ -134,15 +134,15 @@ Partial Public Class BulletEditorForm
         Call kosetuzoku_check() '子弾を追加時に接続チェック
 
         '---後付装飾を取り付けたときの変更---
-        AttachmentSelector7.Items.Clear() '後付装飾初期化
-        AttachmentSelector7.Items.Add("")
+        bb7.Items.Clear() '後付装飾初期化
+        bb7.Items.Add("")
         '弾選択！=装飾
         If Mid(Bullet7.Text, 1, 2) <> "装飾" Then
             '後付コンボボックスの項目
             i = 0
             While i < BB_COUNT
                 If gun_category.Text = bb_set(i, 0) And Bullet_category.Text = bb_set(i, 1) And bb_set(i, 3) = "無し" Then '後付装飾がある条件
-                    AttachmentSelector7.Items.Add(bb_set(i, 2))
+                    bb7.Items.Add(bb_set(i, 2))
                 End If
                 i += 1
             End While

@@ -246,9 +246,9 @@ Partial Public Class BulletEditorForm
         Dim i As Integer = 0
 
         kosetuzoku_check()
-        BulletBox8.Items.Clear()
+        bb8.Items.Clear()
         ' The blank first entry lets the option be left empty.
-        BulletBox8.Items.Add("")
+        bb8.Items.Add("")
 
         ' Decoration bullets, whose text starts with 装飾, get only the blank option.
         If Mid(Bullet8.Text, 1, 2) = "装飾" Then
@@ -259,7 +259,7 @@ Partial Public Class BulletEditorForm
             ' column 3 is 無し are offered, and column 2 is the name shown.
             For i = 0 To BB_COUNT - 1
                 If gun_category.Text = bb_set(i, 0) And Bullet_category.Text = bb_set(i, 1) And bb_set(i, 3) = "無し" Then
-                    BulletBox8.Items.Add(bb_set(i, 2))
+                    bb8.Items.Add(bb_set(i, 2))
                 End If
             Next
         End If
@@ -286,19 +286,19 @@ Partial Public Class BulletEditorForm
         bullet_data(0, 1) = joken1.Text
         bullet_data(0, 2) = category1.Text
         bullet_data(0, 3) = Bullet1.Text
-        bullet_data(0, 4) = BulletBox1.Text
-        bullet_data(0, 5) = XValueBox1.Text
-        bullet_data(0, 6) = YValueBox1.Text
-        bullet_data(0, 7) = ZValueBox1.Text
+        bullet_data(0, 4) = bb1.Text
+        bullet_data(0, 5) = x_1.Text
+        bullet_data(0, 6) = y_1.Text
+        bullet_data(0, 7) = z_1.Text
 
         bullet_data(1, 0) = connect2.Text
         bullet_data(1, 1) = joken2.Text
         bullet_data(1, 2) = category2.Text
         bullet_data(1, 3) = Bullet2.Text
-        bullet_data(1, 4) = BulletBox2.Text
-        bullet_data(1, 5) = XValueBox2.Text
-        bullet_data(1, 6) = YValueBox2.Text
-        bullet_data(1, 7) = ZValueBox2.Text
+        bullet_data(1, 4) = bb2.Text
+        bullet_data(1, 5) = x_2.Text
+        bullet_data(1, 6) = y_2.Text
+        bullet_data(1, 7) = z_2.Text
 
         bullet_data(2, 0) = connect3.Text
         bullet_data(2, 1) = joken3.Text
@@ -313,7 +313,7 @@ Partial Public Class BulletEditorForm
         bullet_data(3, 1) = joken4.Text
         bullet_data(3, 2) = category4.Text
         bullet_data(3, 3) = Bullet4.Text
-        bullet_data(3, 4) = BulletBox4.Text
+        bullet_data(3, 4) = bb4.Text
         bullet_data(3, 5) = x_4.Text
         bullet_data(3, 6) = y_4.Text
         bullet_data(3, 7) = z_4.Text
@@ -322,37 +322,37 @@ Partial Public Class BulletEditorForm
         bullet_data(4, 1) = joken5.Text
         bullet_data(4, 2) = category5.Text
         bullet_data(4, 3) = Bullet5.Text
-        bullet_data(4, 4) = AttachmentSelector5.Text
-        bullet_data(4, 5) = XValueBox5.Text
-        bullet_data(4, 6) = YValueBox5.Text
-        bullet_data(4, 7) = ZValueBox5.Text
+        bullet_data(4, 4) = bb5.Text
+        bullet_data(4, 5) = x_5.Text
+        bullet_data(4, 6) = y_5.Text
+        bullet_data(4, 7) = z_5.Text
 
         bullet_data(5, 0) = connect6.Text
         bullet_data(5, 1) = joken6.Text
         bullet_data(5, 2) = category6.Text
         bullet_data(5, 3) = Bullet6.Text
-        bullet_data(5, 4) = AttachmentSelector6.Text
-        bullet_data(5, 5) = XValueBox6.Text
-        bullet_data(5, 6) = YValueBox6.Text
-        bullet_data(5, 7) = ZValueBox6.Text
+        bullet_data(5, 4) = bb6.Text
+        bullet_data(5, 5) = x_6.Text
+        bullet_data(5, 6) = y_6.Text
+        bullet_data(5, 7) = z_6.Text
 
         bullet_data(6, 0) = connect7.Text
         bullet_data(6, 1) = joken7.Text
         bullet_data(6, 2) = category7.Text
         bullet_data(6, 3) = Bullet7.Text
-        bullet_data(6, 4) = AttachmentSelector7.Text
-        bullet_data(6, 5) = XValueBox7.Text
-        bullet_data(6, 6) = YValueBox7.Text
-        bullet_data(6, 7) = ZValueBox7.Text
+        bullet_data(6, 4) = bb7.Text
+        bullet_data(6, 5) = x_7.Text
+        bullet_data(6, 6) = y_7.Text
+        bullet_data(6, 7) = z_7.Text
 
         bullet_data(7, 0) = connect8.Text
         bullet_data(7, 1) = joken8.Text
         bullet_data(7, 2) = category8.Text
         bullet_data(7, 3) = Bullet8.Text
-        bullet_data(7, 4) = BulletBox8.Text
-        bullet_data(7, 5) = XValueBox8.Text
-        bullet_data(7, 6) = YValueBox8.Text
-        bullet_data(7, 7) = ZValueBox8.Text
+        bullet_data(7, 4) = bb8.Text
+        bullet_data(7, 5) = x_8.Text
+        bullet_data(7, 6) = y_8.Text
+        bullet_data(7, 7) = z_8.Text
 
         ' The ninth row (index 8) is never filled and stays "", so the look-ahead at row i + 1 in
         ' the later passes stays inside the array when i = 7 and finds no mark there.
@@ -375,7 +375,7 @@ Partial Public Class BulletEditorForm
 
 
         Result.Text = Result.Text & "/////////////////////////////////////////////////////" _
-         & System.Environment.NewLine & Bullet_name.Text & "　　　　OP：" & OperationTextBox.Text _
+         & System.Environment.NewLine & Bullet_name.Text & "　　　　OP：" & Bullet_OP.Text _
          & System.Environment.NewLine & "/////////////////////////////////////////////////////" _
          & System.Environment.NewLine
 

@@ -37,7 +37,7 @@ Partial Public Class BulletEditorForm
 
         ' When both name and OP are empty, only the name message is shown. The duplicate
         ' message is reached only when both are filled.
-        If (Bullet_name.Text <> "" And OperationTextBox.Text <> "") And unused_name = True Then
+        If (Bullet_name.Text <> "" And Bullet_OP.Text <> "") And unused_name = True Then
 
             Dim sw As System.IO.StreamWriter
             sw = New System.IO.StreamWriter("db/BE/be_set.csv", _
@@ -45,30 +45,30 @@ Partial Public Class BulletEditorForm
                                             System.Text.Encoding.GetEncoding("shift_jis"))
             ' Field order is the file layout that Bullet_list_SelectedIndexChanged reads back.
             ' It runs 0 weapon type, 1 name, 2 bullet category and 3 OP. Then come eight
-            ' fields per slot (connect, joken, category, Bullet, bullet box, X, Y, Z) starting
+            ' fields per slot (connect, joken, category, Bullet, bb, X, Y, Z) starting
             ' at 4 + 8 × (slot − 1), so slot 3 starts at 20 and slot 8 ends at 67. The
             ' trailing comma adds an empty field 68. Nothing is quoted, so text holding a
             ' comma shifts every later column.
             sw.WriteLine(gun_category.Text + "," +
                          Bullet_name.Text + "," +
                          Bullet_category.Text + "," +
-                         OperationTextBox.Text + "," +
+                         Bullet_OP.Text + "," +
                          connect1.Text + "," +
                          joken1.Text + "," +
                          category1.Text + "," +
                          Bullet1.Text + "," +
-                         BulletBox1.Text + "," +
-                         XValueBox1.Text + "," +
-                         YValueBox1.Text + "," +
-                         ZValueBox1.Text + "," +
+                         bb1.Text + "," +
+                         x_1.Text + "," +
+                         y_1.Text + "," +
+                         z_1.Text + "," +
                          connect2.Text + "," +
                          joken2.Text + "," +
                          category2.Text + "," +
                          Bullet2.Text + "," +
-                         BulletBox2.Text + "," +
-                         XValueBox2.Text + "," +
-                         YValueBox2.Text + "," +
-                         ZValueBox2.Text + "," +
+                         bb2.Text + "," +
+                         x_2.Text + "," +
+                         y_2.Text + "," +
+                         z_2.Text + "," +
                          connect3.Text + "," +
                          joken3.Text + "," +
                          category3.Text + "," +
@@ -81,7 +81,7 @@ Partial Public Class BulletEditorForm
                          joken4.Text + "," +
                          category4.Text + "," +
                          Bullet4.Text + "," +
-                         BulletBox4.Text + "," +
+                         bb4.Text + "," +
                          x_4.Text + "," +
                          y_4.Text + "," +
                          z_4.Text + "," +
@@ -89,34 +89,34 @@ Partial Public Class BulletEditorForm
                          joken5.Text + "," +
                          category5.Text + "," +
                          Bullet5.Text + "," +
-                         AttachmentSelector5.Text + "," +
-                         XValueBox5.Text + "," +
-                         YValueBox5.Text + "," +
-                         ZValueBox5.Text + "," +
+                         bb5.Text + "," +
+                         x_5.Text + "," +
+                         y_5.Text + "," +
+                         z_5.Text + "," +
                          connect6.Text + "," +
                          joken6.Text + "," +
                          category6.Text + "," +
                          Bullet6.Text + "," +
-                         AttachmentSelector6.Text + "," +
-                         XValueBox6.Text + "," +
-                         YValueBox6.Text + "," +
-                         ZValueBox6.Text + "," +
+                         bb6.Text + "," +
+                         x_6.Text + "," +
+                         y_6.Text + "," +
+                         z_6.Text + "," +
                          connect7.Text + "," +
                          joken7.Text + "," +
                          category7.Text + "," +
                          Bullet7.Text + "," +
-                         AttachmentSelector7.Text + "," +
-                         XValueBox7.Text + "," +
-                         YValueBox7.Text + "," +
-                         ZValueBox7.Text + "," +
+                         bb7.Text + "," +
+                         x_7.Text + "," +
+                         y_7.Text + "," +
+                         z_7.Text + "," +
                          connect8.Text + "," +
                          joken8.Text + "," +
                          category8.Text + "," +
                          Bullet8.Text + "," +
-                         BulletBox8.Text + "," +
-                         XValueBox8.Text + "," +
-                         YValueBox8.Text + "," +
-                         ZValueBox8.Text + ",")
+                         bb8.Text + "," +
+                         x_8.Text + "," +
+                         y_8.Text + "," +
+                         z_8.Text + ",")
             sw.Flush()
             sw.Close()
             MsgBox("登録しました")
@@ -124,7 +124,7 @@ Partial Public Class BulletEditorForm
 
         ElseIf Bullet_name.Text = "" Then
             MsgBox("バレット名を入力してください")
-        ElseIf OperationTextBox.Text = "" Then
+        ElseIf Bullet_OP.Text = "" Then
             MsgBox("OPを入力してください")
         ElseIf unused_name = False Then
             MsgBox("既に登録されているバレット名です")
@@ -152,25 +152,25 @@ Partial Public Class BulletEditorForm
             If Bullet_list.Text = data(2) + "：" + data(1) + "　　OP:" + data(3) Then
                 Bullet_name.Text = data(1)
                 Bullet_category.Text = data(2)
-                OperationTextBox.Text = data(3)
+                Bullet_OP.Text = data(3)
                 ' Every row read here needs at least 68 fields; a shorter row throws
                 ' IndexOutOfRangeException.
                 connect1.Text = data(4)
                 joken1.Text = data(5)
                 category1.Text = data(6)
                 Bullet1.Text = data(7)
-                BulletBox1.Text = data(8)
-                XValueBox1.Text = data(9)
-                YValueBox1.Text = data(10)
-                ZValueBox1.Text = data(11)
+                bb1.Text = data(8)
+                x_1.Text = data(9)
+                y_1.Text = data(10)
+                z_1.Text = data(11)
                 connect2.Text = data(12)
                 joken2.Text = data(13)
                 category2.Text = data(14)
                 Bullet2.Text = data(15)
-                BulletBox2.Text = data(16)
-                XValueBox2.Text = data(17)
-                YValueBox2.Text = data(18)
-                ZValueBox2.Text = data(19)
+                bb2.Text = data(16)
+                x_2.Text = data(17)
+                y_2.Text = data(18)
+                z_2.Text = data(19)
                 connect3.Text = data(20)
                 joken3.Text = data(21)
                 category3.Text = data(22)
@@ -183,7 +183,7 @@ Partial Public Class BulletEditorForm
                 joken4.Text = data(29)
                 category4.Text = data(30)
                 Bullet4.Text = data(31)
-                BulletBox4.Text = data(32)
+                bb4.Text = data(32)
                 x_4.Text = data(33)
                 y_4.Text = data(34)
                 z_4.Text = data(35)
@@ -191,34 +191,34 @@ Partial Public Class BulletEditorForm
                 joken5.Text = data(37)
                 category5.Text = data(38)
                 Bullet5.Text = data(39)
-                AttachmentSelector5.Text = data(40)
-                XValueBox5.Text = data(41)
-                YValueBox5.Text = data(42)
-                ZValueBox5.Text = data(43)
+                bb5.Text = data(40)
+                x_5.Text = data(41)
+                y_5.Text = data(42)
+                z_5.Text = data(43)
                 connect6.Text = data(44)
                 joken6.Text = data(45)
                 category6.Text = data(46)
                 Bullet6.Text = data(47)
-                AttachmentSelector6.Text = data(48)
-                XValueBox6.Text = data(49)
-                YValueBox6.Text = data(50)
-                ZValueBox6.Text = data(51)
+                bb6.Text = data(48)
+                x_6.Text = data(49)
+                y_6.Text = data(50)
+                z_6.Text = data(51)
                 connect7.Text = data(52)
                 joken7.Text = data(53)
                 category7.Text = data(54)
                 Bullet7.Text = data(55)
-                AttachmentSelector7.Text = data(56)
-                XValueBox7.Text = data(57)
-                YValueBox7.Text = data(58)
-                ZValueBox7.Text = data(59)
+                bb7.Text = data(56)
+                x_7.Text = data(57)
+                y_7.Text = data(58)
+                z_7.Text = data(59)
                 connect8.Text = data(60)
                 joken8.Text = data(61)
                 category8.Text = data(62)
                 Bullet8.Text = data(63)
-                BulletBox8.Text = data(64)
-                XValueBox8.Text = data(65)
-                YValueBox8.Text = data(66)
-                ZValueBox8.Text = data(67)
+                bb8.Text = data(64)
+                x_8.Text = data(65)
+                y_8.Text = data(66)
+                z_8.Text = data(67)
             End If
             line = sr.ReadLine()
         Loop
@@ -354,12 +354,12 @@ Partial Public Class BulletEditorForm
         category7.Text = ""
         category8.Text = ""
 
-        XValueBox1.Text = ""
-        YValueBox1.Text = ""
-        ZValueBox1.Text = ""
-        XValueBox2.Text = ""
-        YValueBox2.Text = ""
-        ZValueBox2.Text = ""
+        x_1.Text = ""
+        y_1.Text = ""
+        z_1.Text = ""
+        x_2.Text = ""
+        y_2.Text = ""
+        z_2.Text = ""
         x_3.Text = ""
         y_3.Text = ""
         z_3.Text = ""
@@ -369,44 +369,44 @@ Partial Public Class BulletEditorForm
         x_4.Text = ""
         y_4.Text = ""
         z_4.Text = ""
-        XValueBox5.Text = ""
-        YValueBox5.Text = ""
-        ZValueBox5.Text = ""
-        XValueBox6.Text = ""
-        YValueBox6.Text = ""
-        ZValueBox6.Text = ""
-        XValueBox7.Text = ""
-        YValueBox7.Text = ""
-        ZValueBox7.Text = ""
-        XValueBox8.Text = ""
-        YValueBox8.Text = ""
-        ZValueBox8.Text = ""
+        x_5.Text = ""
+        y_5.Text = ""
+        z_5.Text = ""
+        x_6.Text = ""
+        y_6.Text = ""
+        z_6.Text = ""
+        x_7.Text = ""
+        y_7.Text = ""
+        z_7.Text = ""
+        x_8.Text = ""
+        y_8.Text = ""
+        z_8.Text = ""
 
-        OperationTextBox.Text = ""
+        Bullet_OP.Text = ""
 
-        BulletBox1.Items.Clear()
-        BulletBox2.Items.Clear()
+        bb1.Items.Clear()
+        bb2.Items.Clear()
         bb3.Items.Clear()
-        BulletBox4.Items.Clear()
-        AttachmentSelector5.Items.Clear()
-        AttachmentSelector6.Items.Clear()
-        AttachmentSelector7.Items.Clear()
-        BulletBox8.Items.Clear()
+        bb4.Items.Clear()
+        bb5.Items.Clear()
+        bb6.Items.Clear()
+        bb7.Items.Clear()
+        bb8.Items.Clear()
 
     End Sub
-    Private Sub bb1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BulletBox1.SelectedIndexChanged
+    Private Sub bb1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bb1.SelectedIndexChanged
         ' Only slot 1 choosing "モジュール数＋" enables Panel5. The reset below runs only when the
         ' weapon type is "アサルト"; for other types Panel5 keeps its current state.
-        If BulletBox1.Text = "モジュール数＋" Then
+        If bb1.Text = "モジュール数＋" Then
             Panel5.Enabled = True
-        ElseIf gun_category.Text = "アサルト" And BulletBox1.Text <> "モジュール数＋" Then
+        ElseIf gun_category.Text = "アサルト" And bb1.Text <> "モジュール数＋" Then
             Panel5.Enabled = False
             connect5.Text = "固定"
             Bullet5.Items.Clear()
             category5.Items.Clear()
-            XValueBox5.Text = ""
-            YValueBox5.Text = ""
-            ZValueBox5.Text = ""
+            x_5.Text = ""
+            y_5.Text = ""
+            z_5.Text = ""
             damage5.Text = ""
         End If
     End Sub
@@ -491,7 +491,7 @@ Partial Public Class BulletEditorForm
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         clear_window()
     End Sub
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles OperationTextBox.KeyPress
+    Private Sub Bullet_OP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Bullet_OP.KeyPress
         ' Only ASCII digits and Backspace get through, so full-width digits are rejected as
         ' well. Pasting from the context menu raises no KeyPress and is not filtered.
         If e.KeyChar < "0"c OrElse "9"c < e.KeyChar Then

@@ -8,14 +8,14 @@ Partial Class BulletEditorForm
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager
         resources = New System.ComponentModel.ComponentResourceManager(GetType(BulletEditorForm))
-        Me.BulletBox8 = New System.Windows.Forms.ComboBox()
+        Me.bb8 = New System.Windows.Forms.ComboBox()
         Me.Bullet5 = New System.Windows.Forms.ComboBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.connect5 = New System.Windows.Forms.ComboBox()
-        Me.OperationTextBox = New System.Windows.Forms.TextBox()
+        Me.Bullet_OP = New System.Windows.Forms.TextBox()
         Me.joken8 = New System.Windows.Forms.ComboBox()
-        Me.ZValueBox8 = New System.Windows.Forms.TextBox()
-        Me.YValueBox8 = New System.Windows.Forms.TextBox()
+        Me.z_8 = New System.Windows.Forms.TextBox()
+        Me.y_8 = New System.Windows.Forms.TextBox()
         Me.category5 = New System.Windows.Forms.ComboBox()
         Me.Bullet6 = New System.Windows.Forms.ComboBox()
         Me.connect8 = New System.Windows.Forms.ComboBox()
@@ -29,10 +29,10 @@ Partial Class BulletEditorForm
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.joken1 = New System.Windows.Forms.ComboBox()
-        Me.BulletBox1 = New System.Windows.Forms.ComboBox()
-        Me.ZValueBox1 = New System.Windows.Forms.TextBox()
-        Me.YValueBox1 = New System.Windows.Forms.TextBox()
-        Me.XValueBox1 = New System.Windows.Forms.TextBox()
+        Me.bb1 = New System.Windows.Forms.ComboBox()
+        Me.z_1 = New System.Windows.Forms.TextBox()
+        Me.y_1 = New System.Windows.Forms.TextBox()
+        Me.x_1 = New System.Windows.Forms.TextBox()
         Me.category1 = New System.Windows.Forms.ComboBox()
         Me.Bullet1 = New System.Windows.Forms.ComboBox()
         Me.Label9 = New System.Windows.Forms.Label()
@@ -40,13 +40,13 @@ Partial Class BulletEditorForm
         Me.Label = New System.Windows.Forms.Label()
         Me.gun_category = New System.Windows.Forms.ComboBox()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.AttachmentSelector7 = New System.Windows.Forms.ComboBox()
+        Me.bb7 = New System.Windows.Forms.ComboBox()
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.joken5 = New System.Windows.Forms.ComboBox()
-        Me.AttachmentSelector5 = New System.Windows.Forms.ComboBox()
-        Me.ZValueBox5 = New System.Windows.Forms.TextBox()
-        Me.YValueBox5 = New System.Windows.Forms.TextBox()
-        Me.XValueBox5 = New System.Windows.Forms.TextBox()
+        Me.bb5 = New System.Windows.Forms.ComboBox()
+        Me.z_5 = New System.Windows.Forms.TextBox()
+        Me.y_5 = New System.Windows.Forms.TextBox()
+        Me.x_5 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.OperationLabel8 = New System.Windows.Forms.Label()
         Me.OperationLabel7 = New System.Windows.Forms.Label()
@@ -60,10 +60,10 @@ Partial Class BulletEditorForm
         Me.Bullet_list = New System.Windows.Forms.ComboBox()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.バレット管理画面ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ZValueBox7 = New System.Windows.Forms.TextBox()
+        Me.z_7 = New System.Windows.Forms.TextBox()
         Me.Panel7 = New System.Windows.Forms.Panel()
-        Me.YValueBox7 = New System.Windows.Forms.TextBox()
-        Me.XValueBox7 = New System.Windows.Forms.TextBox()
+        Me.y_7 = New System.Windows.Forms.TextBox()
+        Me.x_7 = New System.Windows.Forms.TextBox()
         Me.category7 = New System.Windows.Forms.ComboBox()
         Me.Bullet7 = New System.Windows.Forms.ComboBox()
         Me.connect7 = New System.Windows.Forms.ComboBox()
@@ -72,22 +72,22 @@ Partial Class BulletEditorForm
         Me.Panel6 = New System.Windows.Forms.Panel()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.joken6 = New System.Windows.Forms.ComboBox()
-        Me.AttachmentSelector6 = New System.Windows.Forms.ComboBox()
-        Me.ZValueBox6 = New System.Windows.Forms.TextBox()
-        Me.YValueBox6 = New System.Windows.Forms.TextBox()
-        Me.XValueBox6 = New System.Windows.Forms.TextBox()
+        Me.bb6 = New System.Windows.Forms.ComboBox()
+        Me.z_6 = New System.Windows.Forms.TextBox()
+        Me.y_6 = New System.Windows.Forms.TextBox()
+        Me.x_6 = New System.Windows.Forms.TextBox()
         Me.category6 = New System.Windows.Forms.ComboBox()
         Me.Panel8 = New System.Windows.Forms.Panel()
-        Me.XValueBox8 = New System.Windows.Forms.TextBox()
+        Me.x_8 = New System.Windows.Forms.TextBox()
         Me.category8 = New System.Windows.Forms.ComboBox()
         Me.damage8 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.joken2 = New System.Windows.Forms.ComboBox()
-        Me.BulletBox2 = New System.Windows.Forms.ComboBox()
-        Me.BulletBox4 = New System.Windows.Forms.ComboBox()
-        Me.ZValueBox2 = New System.Windows.Forms.TextBox()
-        Me.YValueBox2 = New System.Windows.Forms.TextBox()
-        Me.XValueBox2 = New System.Windows.Forms.TextBox()
+        Me.bb2 = New System.Windows.Forms.ComboBox()
+        Me.bb4 = New System.Windows.Forms.ComboBox()
+        Me.z_2 = New System.Windows.Forms.TextBox()
+        Me.y_2 = New System.Windows.Forms.TextBox()
+        Me.x_2 = New System.Windows.Forms.TextBox()
         Me.category2 = New System.Windows.Forms.ComboBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Bullet2 = New System.Windows.Forms.ComboBox()
@@ -140,16 +140,16 @@ Partial Class BulletEditorForm
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'BulletBox8
+        'bb8
         '
-        Me.BulletBox8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BulletBox8.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BulletBox8.FormattingEnabled = True
-        Me.BulletBox8.Location = New System.Drawing.Point(395, 4)
-        Me.BulletBox8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.BulletBox8.Name = "BulletBox8"
-        Me.BulletBox8.Size = New System.Drawing.Size(120, 23)
-        Me.BulletBox8.TabIndex = 49
+        Me.bb8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb8.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb8.FormattingEnabled = True
+        Me.bb8.Location = New System.Drawing.Point(395, 4)
+        Me.bb8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb8.Name = "bb8"
+        Me.bb8.Size = New System.Drawing.Size(120, 23)
+        Me.bb8.TabIndex = 49
         '
         'Bullet5
         '
@@ -184,13 +184,13 @@ Partial Class BulletEditorForm
         Me.connect5.Size = New System.Drawing.Size(58, 23)
         Me.connect5.TabIndex = 36
         '
-        'OperationTextBox
+        'Bullet_OP
         '
-        Me.OperationTextBox.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.OperationTextBox.Location = New System.Drawing.Point(438, 29)
-        Me.OperationTextBox.Name = "OperationTextBox"
-        Me.OperationTextBox.Size = New System.Drawing.Size(92, 22)
-        Me.OperationTextBox.TabIndex = 99
+        Me.Bullet_OP.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Bullet_OP.Location = New System.Drawing.Point(438, 29)
+        Me.Bullet_OP.Name = "Bullet_OP"
+        Me.Bullet_OP.Size = New System.Drawing.Size(92, 22)
+        Me.Bullet_OP.TabIndex = 99
         '
         'joken8
         '
@@ -203,23 +203,23 @@ Partial Class BulletEditorForm
         Me.joken8.Size = New System.Drawing.Size(136, 23)
         Me.joken8.TabIndex = 43
         '
-        'ZValueBox8
+        'z_8
         '
-        Me.ZValueBox8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ZValueBox8.Location = New System.Drawing.Point(313, 4)
-        Me.ZValueBox8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ZValueBox8.Name = "ZValueBox8"
-        Me.ZValueBox8.Size = New System.Drawing.Size(34, 19)
-        Me.ZValueBox8.TabIndex = 46
+        Me.z_8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.z_8.Location = New System.Drawing.Point(313, 4)
+        Me.z_8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.z_8.Name = "z_8"
+        Me.z_8.Size = New System.Drawing.Size(34, 19)
+        Me.z_8.TabIndex = 46
         '
-        'YValueBox8
+        'y_8
         '
-        Me.YValueBox8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.YValueBox8.Location = New System.Drawing.Point(273, 4)
-        Me.YValueBox8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.YValueBox8.Name = "YValueBox8"
-        Me.YValueBox8.Size = New System.Drawing.Size(34, 19)
-        Me.YValueBox8.TabIndex = 45
+        Me.y_8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.y_8.Location = New System.Drawing.Point(273, 4)
+        Me.y_8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.y_8.Name = "y_8"
+        Me.y_8.Size = New System.Drawing.Size(34, 19)
+        Me.y_8.TabIndex = 45
         '
         'category5
         '
@@ -346,10 +346,10 @@ Partial Class BulletEditorForm
         '
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.joken1)
-        Me.Panel1.Controls.Add(Me.BulletBox1)
-        Me.Panel1.Controls.Add(Me.ZValueBox1)
-        Me.Panel1.Controls.Add(Me.YValueBox1)
-        Me.Panel1.Controls.Add(Me.XValueBox1)
+        Me.Panel1.Controls.Add(Me.bb1)
+        Me.Panel1.Controls.Add(Me.z_1)
+        Me.Panel1.Controls.Add(Me.y_1)
+        Me.Panel1.Controls.Add(Me.x_1)
         Me.Panel1.Controls.Add(Me.category1)
         Me.Panel1.Controls.Add(Me.Bullet1)
         Me.Panel1.Controls.Add(Me.Label9)
@@ -372,43 +372,43 @@ Partial Class BulletEditorForm
         Me.joken1.Size = New System.Drawing.Size(136, 23)
         Me.joken1.TabIndex = 6
         '
-        'BulletBox1
+        'bb1
         '
-        Me.BulletBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BulletBox1.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BulletBox1.FormattingEnabled = True
-        Me.BulletBox1.Location = New System.Drawing.Point(389, 4)
-        Me.BulletBox1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.BulletBox1.Name = "BulletBox1"
-        Me.BulletBox1.Size = New System.Drawing.Size(120, 23)
-        Me.BulletBox1.TabIndex = 11
+        Me.bb1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb1.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb1.FormattingEnabled = True
+        Me.bb1.Location = New System.Drawing.Point(389, 4)
+        Me.bb1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb1.Name = "bb1"
+        Me.bb1.Size = New System.Drawing.Size(120, 23)
+        Me.bb1.TabIndex = 11
         '
-        'ZValueBox1
+        'z_1
         '
-        Me.ZValueBox1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ZValueBox1.Location = New System.Drawing.Point(313, 4)
-        Me.ZValueBox1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ZValueBox1.Name = "ZValueBox1"
-        Me.ZValueBox1.Size = New System.Drawing.Size(34, 19)
-        Me.ZValueBox1.TabIndex = 9
+        Me.z_1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.z_1.Location = New System.Drawing.Point(313, 4)
+        Me.z_1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.z_1.Name = "z_1"
+        Me.z_1.Size = New System.Drawing.Size(34, 19)
+        Me.z_1.TabIndex = 9
         '
-        'YValueBox1
+        'y_1
         '
-        Me.YValueBox1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.YValueBox1.Location = New System.Drawing.Point(272, 4)
-        Me.YValueBox1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.YValueBox1.Name = "YValueBox1"
-        Me.YValueBox1.Size = New System.Drawing.Size(34, 19)
-        Me.YValueBox1.TabIndex = 8
+        Me.y_1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.y_1.Location = New System.Drawing.Point(272, 4)
+        Me.y_1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.y_1.Name = "y_1"
+        Me.y_1.Size = New System.Drawing.Size(34, 19)
+        Me.y_1.TabIndex = 8
         '
-        'XValueBox1
+        'x_1
         '
-        Me.XValueBox1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.XValueBox1.Location = New System.Drawing.Point(233, 4)
-        Me.XValueBox1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.XValueBox1.Name = "XValueBox1"
-        Me.XValueBox1.Size = New System.Drawing.Size(34, 19)
-        Me.XValueBox1.TabIndex = 7
+        Me.x_1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.x_1.Location = New System.Drawing.Point(233, 4)
+        Me.x_1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.x_1.Name = "x_1"
+        Me.x_1.Size = New System.Drawing.Size(34, 19)
+        Me.x_1.TabIndex = 7
         '
         'category1
         '
@@ -487,25 +487,25 @@ Partial Class BulletEditorForm
         Me.Label13.TabIndex = 30
         Me.Label13.Text = "５"
         '
-        'AttachmentSelector7
+        'bb7
         '
-        Me.AttachmentSelector7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.AttachmentSelector7.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.AttachmentSelector7.FormattingEnabled = True
-        Me.AttachmentSelector7.Location = New System.Drawing.Point(395, 2)
-        Me.AttachmentSelector7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.AttachmentSelector7.Name = "AttachmentSelector7"
-        Me.AttachmentSelector7.Size = New System.Drawing.Size(120, 23)
-        Me.AttachmentSelector7.TabIndex = 67
+        Me.bb7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb7.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb7.FormattingEnabled = True
+        Me.bb7.Location = New System.Drawing.Point(395, 2)
+        Me.bb7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb7.Name = "bb7"
+        Me.bb7.Size = New System.Drawing.Size(120, 23)
+        Me.bb7.TabIndex = 67
         '
         'Panel5
         '
         Me.Panel5.Controls.Add(Me.Label5)
         Me.Panel5.Controls.Add(Me.joken5)
-        Me.Panel5.Controls.Add(Me.AttachmentSelector5)
-        Me.Panel5.Controls.Add(Me.ZValueBox5)
-        Me.Panel5.Controls.Add(Me.YValueBox5)
-        Me.Panel5.Controls.Add(Me.XValueBox5)
+        Me.Panel5.Controls.Add(Me.bb5)
+        Me.Panel5.Controls.Add(Me.z_5)
+        Me.Panel5.Controls.Add(Me.y_5)
+        Me.Panel5.Controls.Add(Me.x_5)
         Me.Panel5.Controls.Add(Me.category5)
         Me.Panel5.Controls.Add(Me.Bullet5)
         Me.Panel5.Controls.Add(Me.connect5)
@@ -528,43 +528,43 @@ Partial Class BulletEditorForm
         Me.joken5.Size = New System.Drawing.Size(136, 23)
         Me.joken5.TabIndex = 37
         '
-        'AttachmentSelector5
+        'bb5
         '
-        Me.AttachmentSelector5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.AttachmentSelector5.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.AttachmentSelector5.FormattingEnabled = True
-        Me.AttachmentSelector5.Location = New System.Drawing.Point(391, 8)
-        Me.AttachmentSelector5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.AttachmentSelector5.Name = "AttachmentSelector5"
-        Me.AttachmentSelector5.Size = New System.Drawing.Size(120, 23)
-        Me.AttachmentSelector5.TabIndex = 43
+        Me.bb5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb5.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb5.FormattingEnabled = True
+        Me.bb5.Location = New System.Drawing.Point(391, 8)
+        Me.bb5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb5.Name = "bb5"
+        Me.bb5.Size = New System.Drawing.Size(120, 23)
+        Me.bb5.TabIndex = 43
         '
-        'ZValueBox5
+        'z_5
         '
-        Me.ZValueBox5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ZValueBox5.Location = New System.Drawing.Point(314, 8)
-        Me.ZValueBox5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ZValueBox5.Name = "ZValueBox5"
-        Me.ZValueBox5.Size = New System.Drawing.Size(34, 19)
-        Me.ZValueBox5.TabIndex = 4140
+        Me.z_5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.z_5.Location = New System.Drawing.Point(314, 8)
+        Me.z_5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.z_5.Name = "z_5"
+        Me.z_5.Size = New System.Drawing.Size(34, 19)
+        Me.z_5.TabIndex = 4140
         '
-        'YValueBox5
+        'y_5
         '
-        Me.YValueBox5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.YValueBox5.Location = New System.Drawing.Point(275, 8)
-        Me.YValueBox5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.YValueBox5.Name = "YValueBox5"
-        Me.YValueBox5.Size = New System.Drawing.Size(34, 19)
-        Me.YValueBox5.TabIndex = 39
+        Me.y_5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.y_5.Location = New System.Drawing.Point(275, 8)
+        Me.y_5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.y_5.Name = "y_5"
+        Me.y_5.Size = New System.Drawing.Size(34, 19)
+        Me.y_5.TabIndex = 39
         '
-        'XValueBox5
+        'x_5
         '
-        Me.XValueBox5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.XValueBox5.Location = New System.Drawing.Point(235, 8)
-        Me.XValueBox5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.XValueBox5.Name = "XValueBox5"
-        Me.XValueBox5.Size = New System.Drawing.Size(34, 19)
-        Me.XValueBox5.TabIndex = 38
+        Me.x_5.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.x_5.Location = New System.Drawing.Point(235, 8)
+        Me.x_5.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.x_5.Name = "x_5"
+        Me.x_5.Size = New System.Drawing.Size(34, 19)
+        Me.x_5.TabIndex = 38
         '
         'Button2
         '
@@ -689,23 +689,23 @@ Partial Class BulletEditorForm
         Me.バレット管理画面ToolStripMenuItem.Size = New System.Drawing.Size(116, 22)
         Me.バレット管理画面ToolStripMenuItem.Text = "バレット管理画面"
         '
-        'ZValueBox7
+        'z_7
         '
-        Me.ZValueBox7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ZValueBox7.Location = New System.Drawing.Point(313, 2)
-        Me.ZValueBox7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ZValueBox7.Name = "ZValueBox7"
-        Me.ZValueBox7.Size = New System.Drawing.Size(34, 19)
-        Me.ZValueBox7.TabIndex = 64
+        Me.z_7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.z_7.Location = New System.Drawing.Point(313, 2)
+        Me.z_7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.z_7.Name = "z_7"
+        Me.z_7.Size = New System.Drawing.Size(34, 19)
+        Me.z_7.TabIndex = 64
         '
         'Panel7
         '
         Me.Panel7.Controls.Add(Me.Label7)
         Me.Panel7.Controls.Add(Me.joken7)
-        Me.Panel7.Controls.Add(Me.AttachmentSelector7)
-        Me.Panel7.Controls.Add(Me.ZValueBox7)
-        Me.Panel7.Controls.Add(Me.YValueBox7)
-        Me.Panel7.Controls.Add(Me.XValueBox7)
+        Me.Panel7.Controls.Add(Me.bb7)
+        Me.Panel7.Controls.Add(Me.z_7)
+        Me.Panel7.Controls.Add(Me.y_7)
+        Me.Panel7.Controls.Add(Me.x_7)
         Me.Panel7.Controls.Add(Me.category7)
         Me.Panel7.Controls.Add(Me.Bullet7)
         Me.Panel7.Controls.Add(Me.connect7)
@@ -717,23 +717,23 @@ Partial Class BulletEditorForm
         Me.Panel7.Size = New System.Drawing.Size(529, 58)
         Me.Panel7.TabIndex = 111
         '
-        'YValueBox7
+        'y_7
         '
-        Me.YValueBox7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.YValueBox7.Location = New System.Drawing.Point(273, 2)
-        Me.YValueBox7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.YValueBox7.Name = "YValueBox7"
-        Me.YValueBox7.Size = New System.Drawing.Size(34, 19)
-        Me.YValueBox7.TabIndex = 63
+        Me.y_7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.y_7.Location = New System.Drawing.Point(273, 2)
+        Me.y_7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.y_7.Name = "y_7"
+        Me.y_7.Size = New System.Drawing.Size(34, 19)
+        Me.y_7.TabIndex = 63
         '
-        'XValueBox7
+        'x_7
         '
-        Me.XValueBox7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.XValueBox7.Location = New System.Drawing.Point(234, 2)
-        Me.XValueBox7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.XValueBox7.Name = "XValueBox7"
-        Me.XValueBox7.Size = New System.Drawing.Size(34, 19)
-        Me.XValueBox7.TabIndex = 62
+        Me.x_7.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.x_7.Location = New System.Drawing.Point(234, 2)
+        Me.x_7.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.x_7.Name = "x_7"
+        Me.x_7.Size = New System.Drawing.Size(34, 19)
+        Me.x_7.TabIndex = 62
         '
         'category7
         '
@@ -793,10 +793,10 @@ Partial Class BulletEditorForm
         '
         Me.Panel6.Controls.Add(Me.Label6)
         Me.Panel6.Controls.Add(Me.joken6)
-        Me.Panel6.Controls.Add(Me.AttachmentSelector6)
-        Me.Panel6.Controls.Add(Me.ZValueBox6)
-        Me.Panel6.Controls.Add(Me.YValueBox6)
-        Me.Panel6.Controls.Add(Me.XValueBox6)
+        Me.Panel6.Controls.Add(Me.bb6)
+        Me.Panel6.Controls.Add(Me.z_6)
+        Me.Panel6.Controls.Add(Me.y_6)
+        Me.Panel6.Controls.Add(Me.x_6)
         Me.Panel6.Controls.Add(Me.category6)
         Me.Panel6.Controls.Add(Me.Label14)
         Me.Panel6.Controls.Add(Me.Bullet6)
@@ -830,43 +830,43 @@ Partial Class BulletEditorForm
         Me.joken6.Size = New System.Drawing.Size(136, 23)
         Me.joken6.TabIndex = 45
         '
-        'AttachmentSelector6
+        'bb6
         '
-        Me.AttachmentSelector6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.AttachmentSelector6.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.AttachmentSelector6.FormattingEnabled = True
-        Me.AttachmentSelector6.Location = New System.Drawing.Point(393, 5)
-        Me.AttachmentSelector6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.AttachmentSelector6.Name = "AttachmentSelector6"
-        Me.AttachmentSelector6.Size = New System.Drawing.Size(120, 23)
-        Me.AttachmentSelector6.TabIndex = 51
+        Me.bb6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb6.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb6.FormattingEnabled = True
+        Me.bb6.Location = New System.Drawing.Point(393, 5)
+        Me.bb6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb6.Name = "bb6"
+        Me.bb6.Size = New System.Drawing.Size(120, 23)
+        Me.bb6.TabIndex = 51
         '
-        'ZValueBox6
+        'z_6
         '
-        Me.ZValueBox6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ZValueBox6.Location = New System.Drawing.Point(314, 4)
-        Me.ZValueBox6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ZValueBox6.Name = "ZValueBox6"
-        Me.ZValueBox6.Size = New System.Drawing.Size(34, 19)
-        Me.ZValueBox6.TabIndex = 48
+        Me.z_6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.z_6.Location = New System.Drawing.Point(314, 4)
+        Me.z_6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.z_6.Name = "z_6"
+        Me.z_6.Size = New System.Drawing.Size(34, 19)
+        Me.z_6.TabIndex = 48
         '
-        'YValueBox6
+        'y_6
         '
-        Me.YValueBox6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.YValueBox6.Location = New System.Drawing.Point(273, 4)
-        Me.YValueBox6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.YValueBox6.Name = "YValueBox6"
-        Me.YValueBox6.Size = New System.Drawing.Size(34, 19)
-        Me.YValueBox6.TabIndex = 47
+        Me.y_6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.y_6.Location = New System.Drawing.Point(273, 4)
+        Me.y_6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.y_6.Name = "y_6"
+        Me.y_6.Size = New System.Drawing.Size(34, 19)
+        Me.y_6.TabIndex = 47
         '
-        'XValueBox6
+        'x_6
         '
-        Me.XValueBox6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.XValueBox6.Location = New System.Drawing.Point(234, 4)
-        Me.XValueBox6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.XValueBox6.Name = "XValueBox6"
-        Me.XValueBox6.Size = New System.Drawing.Size(34, 19)
-        Me.XValueBox6.TabIndex = 46
+        Me.x_6.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.x_6.Location = New System.Drawing.Point(234, 4)
+        Me.x_6.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.x_6.Name = "x_6"
+        Me.x_6.Size = New System.Drawing.Size(34, 19)
+        Me.x_6.TabIndex = 46
         '
         'category6
         '
@@ -882,10 +882,10 @@ Partial Class BulletEditorForm
         'Panel8
         '
         Me.Panel8.Controls.Add(Me.joken8)
-        Me.Panel8.Controls.Add(Me.BulletBox8)
-        Me.Panel8.Controls.Add(Me.ZValueBox8)
-        Me.Panel8.Controls.Add(Me.YValueBox8)
-        Me.Panel8.Controls.Add(Me.XValueBox8)
+        Me.Panel8.Controls.Add(Me.bb8)
+        Me.Panel8.Controls.Add(Me.z_8)
+        Me.Panel8.Controls.Add(Me.y_8)
+        Me.Panel8.Controls.Add(Me.x_8)
         Me.Panel8.Controls.Add(Me.category8)
         Me.Panel8.Controls.Add(Me.Label16)
         Me.Panel8.Controls.Add(Me.Bullet8)
@@ -898,14 +898,14 @@ Partial Class BulletEditorForm
         Me.Panel8.Size = New System.Drawing.Size(529, 72)
         Me.Panel8.TabIndex = 112
         '
-        'XValueBox8
+        'x_8
         '
-        Me.XValueBox8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.XValueBox8.Location = New System.Drawing.Point(234, 4)
-        Me.XValueBox8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.XValueBox8.Name = "XValueBox8"
-        Me.XValueBox8.Size = New System.Drawing.Size(34, 19)
-        Me.XValueBox8.TabIndex = 44
+        Me.x_8.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.x_8.Location = New System.Drawing.Point(234, 4)
+        Me.x_8.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.x_8.Name = "x_8"
+        Me.x_8.Size = New System.Drawing.Size(34, 19)
+        Me.x_8.TabIndex = 44
         '
         'category8
         '
@@ -951,54 +951,54 @@ Partial Class BulletEditorForm
         Me.joken2.Size = New System.Drawing.Size(136, 23)
         Me.joken2.TabIndex = 13
         '
-        'BulletBox2
+        'bb2
         '
-        Me.BulletBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BulletBox2.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BulletBox2.FormattingEnabled = True
-        Me.BulletBox2.Location = New System.Drawing.Point(390, 9)
-        Me.BulletBox2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.BulletBox2.Name = "BulletBox2"
-        Me.BulletBox2.Size = New System.Drawing.Size(120, 23)
-        Me.BulletBox2.TabIndex = 19
+        Me.bb2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb2.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb2.FormattingEnabled = True
+        Me.bb2.Location = New System.Drawing.Point(390, 9)
+        Me.bb2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb2.Name = "bb2"
+        Me.bb2.Size = New System.Drawing.Size(120, 23)
+        Me.bb2.TabIndex = 19
         '
-        'BulletBox4
+        'bb4
         '
-        Me.BulletBox4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BulletBox4.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BulletBox4.FormattingEnabled = True
-        Me.BulletBox4.Location = New System.Drawing.Point(391, 4)
-        Me.BulletBox4.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.BulletBox4.Name = "BulletBox4"
-        Me.BulletBox4.Size = New System.Drawing.Size(120, 23)
-        Me.BulletBox4.TabIndex = 35
+        Me.bb4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.bb4.Font = New System.Drawing.Font("MS UI Gothic", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bb4.FormattingEnabled = True
+        Me.bb4.Location = New System.Drawing.Point(391, 4)
+        Me.bb4.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.bb4.Name = "bb4"
+        Me.bb4.Size = New System.Drawing.Size(120, 23)
+        Me.bb4.TabIndex = 35
         '
-        'ZValueBox2
+        'z_2
         '
-        Me.ZValueBox2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ZValueBox2.Location = New System.Drawing.Point(313, 9)
-        Me.ZValueBox2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ZValueBox2.Name = "ZValueBox2"
-        Me.ZValueBox2.Size = New System.Drawing.Size(34, 19)
-        Me.ZValueBox2.TabIndex = 16
+        Me.z_2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.z_2.Location = New System.Drawing.Point(313, 9)
+        Me.z_2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.z_2.Name = "z_2"
+        Me.z_2.Size = New System.Drawing.Size(34, 19)
+        Me.z_2.TabIndex = 16
         '
-        'YValueBox2
+        'y_2
         '
-        Me.YValueBox2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.YValueBox2.Location = New System.Drawing.Point(272, 9)
-        Me.YValueBox2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.YValueBox2.Name = "YValueBox2"
-        Me.YValueBox2.Size = New System.Drawing.Size(34, 19)
-        Me.YValueBox2.TabIndex = 15
+        Me.y_2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.y_2.Location = New System.Drawing.Point(272, 9)
+        Me.y_2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.y_2.Name = "y_2"
+        Me.y_2.Size = New System.Drawing.Size(34, 19)
+        Me.y_2.TabIndex = 15
         '
-        'XValueBox2
+        'x_2
         '
-        Me.XValueBox2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.XValueBox2.Location = New System.Drawing.Point(233, 9)
-        Me.XValueBox2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.XValueBox2.Name = "XValueBox2"
-        Me.XValueBox2.Size = New System.Drawing.Size(34, 19)
-        Me.XValueBox2.TabIndex = 14
+        Me.x_2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.x_2.Location = New System.Drawing.Point(233, 9)
+        Me.x_2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.x_2.Name = "x_2"
+        Me.x_2.Size = New System.Drawing.Size(34, 19)
+        Me.x_2.TabIndex = 14
         '
         'category2
         '
@@ -1203,7 +1203,7 @@ Partial Class BulletEditorForm
         '
         Me.Panel4.Controls.Add(Me.Label4)
         Me.Panel4.Controls.Add(Me.joken4)
-        Me.Panel4.Controls.Add(Me.BulletBox4)
+        Me.Panel4.Controls.Add(Me.bb4)
         Me.Panel4.Controls.Add(Me.z_4)
         Me.Panel4.Controls.Add(Me.y_4)
         Me.Panel4.Controls.Add(Me.x_4)
@@ -1304,10 +1304,10 @@ Partial Class BulletEditorForm
         '
         Me.Panel2.Controls.Add(Me.Label2)
         Me.Panel2.Controls.Add(Me.joken2)
-        Me.Panel2.Controls.Add(Me.BulletBox2)
-        Me.Panel2.Controls.Add(Me.ZValueBox2)
-        Me.Panel2.Controls.Add(Me.YValueBox2)
-        Me.Panel2.Controls.Add(Me.XValueBox2)
+        Me.Panel2.Controls.Add(Me.bb2)
+        Me.Panel2.Controls.Add(Me.z_2)
+        Me.Panel2.Controls.Add(Me.y_2)
+        Me.Panel2.Controls.Add(Me.x_2)
         Me.Panel2.Controls.Add(Me.category2)
         Me.Panel2.Controls.Add(Me.Label10)
         Me.Panel2.Controls.Add(Me.Bullet2)
@@ -1451,7 +1451,7 @@ Partial Class BulletEditorForm
         Me.ClientSize = New System.Drawing.Size(884, 625)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Result)
-        Me.Controls.Add(Me.OperationTextBox)
+        Me.Controls.Add(Me.Bullet_OP)
         Me.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Label)

@@ -28,11 +28,6 @@ Partial Public Class BulletEditorForm
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents joken3 As System.Windows.Forms.ComboBox
-    ''' <summary>
-    ''' The eight module rows do not share one naming pattern. Row 3 uses bb3, x_3, y_3 and z_3, row
-    ''' 4 uses x_4, y_4 and z_4, and rows 5 to 7 use AttachmentSelector. Code that walks the rows
-    ''' must name each control as it stands.
-    ''' </summary>
     Friend WithEvents bb3 As System.Windows.Forms.ComboBox
     Friend WithEvents z_3 As System.Windows.Forms.TextBox
     Friend WithEvents y_3 As System.Windows.Forms.TextBox

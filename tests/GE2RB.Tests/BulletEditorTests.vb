@@ -36,7 +36,7 @@ Public Class BulletEditorTests
 
     Function Register(name As String, op As String) As List(Of String)
         f.Bullet_name.Text = name
-        f.OperationTextBox.Text = op
+        f.Bullet_OP.Text = op
         Return Modals(Sub() f.Button10.PerformClick())
     End Function
 
@@ -68,7 +68,7 @@ Public Class BulletEditorTests
         Assert.Equal({"弾丸：直進弾", "レーザー：曲射", "装飾：花火"}, ItemsOf(f.Bullet1))
         Pick("Bullet1", "弾丸：直進弾")
         Assert.Equal("子接続：OK", f.Label1.Text)
-        Assert.Equal({"", "威力＋", "初弾強化"}, ItemsOf(f.BulletBox1))
+        Assert.Equal({"", "威力＋", "初弾強化"}, ItemsOf(f.bb1))
 
         Pick("gun_category", "アサルト")
         Assert.Equal({"火 M", "氷 M", "雷 M", "神 M", "毒 M", "麻痺 M", "対神抗体 M", "無属性 M"}, ItemsOf(f.category1))
@@ -106,7 +106,7 @@ Public Class BulletEditorTests
         Pick("gun_category", "アサルト")
         Assert.False(f.Panel5.Enabled)
         Stage(1, "固定", "火 M", "連射弾：直進")
-        Pick("BulletBox1", "モジュール数＋")
+        Pick("bb1", "モジュール数＋")
         Assert.True(f.Panel5.Enabled)
     End Sub
 
@@ -116,10 +116,10 @@ Public Class BulletEditorTests
         Assert.Equal("", f.Result.Text)
 
         Stage(1, "固定", "火 S", "弾丸：直進弾")
-        Pick("BulletBox1", "威力＋")
-        f.XValueBox1.Text = "1"
+        Pick("bb1", "威力＋")
+        f.x_1.Text = "1"
         f.Bullet_name.Text = "テスト"
-        f.OperationTextBox.Text = "12"
+        f.Bullet_OP.Text = "12"
         f.Button9.PerformClick()
         Assert.Equal({"テスト　　　　OP：12", "火 S 弾丸：直進弾 （ボタンを押したら x.1 y. z.）威力＋"},
                      f.Result.Lines.Where(Function(l) Not l.StartsWith("/") And l <> "").ToArray())
@@ -141,7 +141,7 @@ Public Class BulletEditorTests
     <Fact>
     Sub SavedBulletList_ListsTheWeaponsBullets_AndLoadsOneBack()
         Stage(1, "固定", "火 S", "弾丸：直進弾")
-        Pick("BulletBox1", "威力＋")
+        Pick("bb1", "威力＋")
         Stage(2, "1", "火 S", "装飾：花火")
         Register("A", "10")
         Assert.Equal({"攻撃弾：A　　OP:10"}, ItemsOf(f.Bullet_list))
@@ -152,8 +152,8 @@ Public Class BulletEditorTests
         Assert.Equal("", f.category1.Text)
         Pick("Bullet_list", "攻撃弾：A　　OP:10")
 
-        Assert.Equal({"A", "10"}, {f.Bullet_name.Text, f.OperationTextBox.Text})
-        Assert.Equal({"火 S", "弾丸：直進弾", "威力＋", "子接続：OK"}, {f.category1.Text, f.Bullet1.Text, f.BulletBox1.Text, f.Label1.Text})
+        Assert.Equal({"A", "10"}, {f.Bullet_name.Text, f.Bullet_OP.Text})
+        Assert.Equal({"火 S", "弾丸：直進弾", "威力＋", "子接続：OK"}, {f.category1.Text, f.Bullet1.Text, f.bb1.Text, f.Label1.Text})
         Assert.Equal({"1", "1と同時に", "火 S", "装飾：花火"}, {f.connect2.Text, f.joken2.Text, f.category2.Text, f.Bullet2.Text})
     End Sub
 
@@ -171,7 +171,7 @@ Public Class BulletEditorTests
 
         For Each key In {"a"c, "５"c, "7"c, ControlChars.Back}
             Dim press As New KeyPressEventArgs(key)
-            Raise(f.OperationTextBox, "OnKeyPress", press)
+            Raise(f.Bullet_OP, "OnKeyPress", press)
             Assert.Equal(key = "7"c Or key = ControlChars.Back, Not press.Handled)
         Next
     End Sub
@@ -225,8 +225,8 @@ Public Class BulletEditorTests
         Stage(1, "固定", "火 S", "弾丸：直進弾")
         Stage(2, "1", "火 S", "弾丸：直進弾")
         Stage(3, "1", "火 S", "装飾：花火")
-        Assert.Equal({"", "威力＋", "初弾強化"}, ItemsOf(f.BulletBox1))
-        Assert.Equal({"", "威力＋"}, ItemsOf(f.BulletBox2))
+        Assert.Equal({"", "威力＋", "初弾強化"}, ItemsOf(f.bb1))
+        Assert.Equal({"", "威力＋"}, ItemsOf(f.bb2))
         Assert.Equal({""}, ItemsOf(f.bb3))
     End Sub
 
