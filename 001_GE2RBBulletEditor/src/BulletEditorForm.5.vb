@@ -268,7 +268,7 @@ Partial Public Class BulletEditorForm
 
     Private Sub connect1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles connect1.SelectedIndexChanged
     End Sub
-    Public Sub Button9_Click()
+    Public Sub Button9_Click() Handles Button9.Click
 
         ' The first slot is required, and nothing is printed without it.
         If Bullet1.Text = "" Then

@@ -500,7 +500,4 @@ Partial Public Class BulletEditorForm
             End If
         End If
     End Sub
-    Private Sub RelayButton9Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Button9_Click()
-    End Sub
 End Class
