@@ -130,7 +130,7 @@ Partial Class BulletEditorForm
                 ' Column 0 holds the weapon types joined by "・". A row counts for the chosen
                 ' weapon if any part matches exactly, so "ブラスト・スナイパー" appears under both ブラスト and
                 ' スナイパー.
-                Dim tmp_data_array() As String = src.Split(CType("・", Char))
+                Dim tmp_data_array() As String = src.Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -256,7 +256,7 @@ Partial Class BulletEditorForm
         Do Until IsNothing(stBuffer)
             ' This is a plain comma split with no quote handling. A matching row needs at least
             ' four fields, or building the list entry fails.
-            stSprit = stBuffer.Split(CType(",", Char))
+            stSprit = stBuffer.Split(","c)
             If gun_category.Text = stSprit(0) Then
                 Bullet_list.Items.Add(stSprit(2) + "：" + stSprit(1) + "　　OP:" + stSprit(3))
             End If
@@ -279,7 +279,7 @@ Partial Class BulletEditorForm
 
             If data_set(i, 0) <> "" Then
                 Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split(CType("・", Char))
+                Dim tmp_data_array() As String = src.Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -328,7 +328,7 @@ Partial Class BulletEditorForm
 
             If data_set(i, 0) <> "" Then
                 Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split(CType("・", Char))
+                Dim tmp_data_array() As String = src.Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -372,7 +372,7 @@ Partial Class BulletEditorForm
 
             If data_set(i, 0) <> "" Then
                 Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split(CType("・", Char))
+                Dim tmp_data_array() As String = src.Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -416,7 +416,7 @@ Partial Class BulletEditorForm
 
             If data_set(i, 0) <> "" Then
                 Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split(CType("・", Char))
+                Dim tmp_data_array() As String = src.Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
