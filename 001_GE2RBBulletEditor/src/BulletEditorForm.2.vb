@@ -126,11 +126,10 @@ Partial Class BulletEditorForm
         Do While i < DATA_COUNT
             Dim data_in As Boolean = False
             If data_set(i, 0) <> "" Then
-                Dim src As String = data_set(i, 0)
                 ' Column 0 holds the weapon types joined by "・". A row counts for the chosen
                 ' weapon if any part matches exactly, so "ブラスト・スナイパー" appears under both ブラスト and
                 ' スナイパー.
-                Dim tmp_data_array() As String = src.Split("・"c)
+                Dim tmp_data_array() As String = data_set(i, 0).Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -278,8 +277,7 @@ Partial Class BulletEditorForm
             Dim data_in As Boolean = False
 
             If data_set(i, 0) <> "" Then
-                Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split("・"c)
+                Dim tmp_data_array() As String = data_set(i, 0).Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -327,8 +325,7 @@ Partial Class BulletEditorForm
             Dim data_in As Boolean = False
 
             If data_set(i, 0) <> "" Then
-                Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split("・"c)
+                Dim tmp_data_array() As String = data_set(i, 0).Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -371,8 +368,7 @@ Partial Class BulletEditorForm
             Dim data_in As Boolean = False
 
             If data_set(i, 0) <> "" Then
-                Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split("・"c)
+                Dim tmp_data_array() As String = data_set(i, 0).Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then
@@ -415,8 +411,7 @@ Partial Class BulletEditorForm
             Dim data_in As Boolean = False
 
             If data_set(i, 0) <> "" Then
-                Dim src As String = data_set(i, 0)
-                Dim tmp_data_array() As String = src.Split("・"c)
+                Dim tmp_data_array() As String = data_set(i, 0).Split("・"c)
                 Dim j As Integer = 0
                 Do While j <= tmp_data_array.Length - 1
                     If tmp_data_array(j) = gun_category.Text Then

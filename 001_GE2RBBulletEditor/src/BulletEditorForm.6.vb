@@ -130,8 +130,7 @@ Partial Public Class BulletEditorForm
             MsgBox("既に登録されているバレット名です")
         End If
 
-        Dim temp As String = gun_category.Text
-        gun_category.Text = temp
+        gun_category.Text = gun_category.Text
 
     End Sub
     Private Sub Bullet_list_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bullet_list.SelectedIndexChanged
