@@ -4,7 +4,7 @@ Partial Class BulletEditorForm
     ''' <summary>
     ''' The form is cleared and make_db runs before any list is filled.
     ''' </summary>
-    Private Sub be1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub BulletEditorForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'UI初期化
         clear_window()
 

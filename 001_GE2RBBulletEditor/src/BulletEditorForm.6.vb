@@ -416,11 +416,11 @@ Partial Public Class BulletEditorForm
         End If
     End Sub
     Private Sub バレット管理画面ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バレット管理画面ToolStripMenuItem.Click
-        Dim new_be2 As New BulletManagerForm
+        Dim manager As New BulletManagerForm
         ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here
         ' after the dialog returns.
-        new_be2.ShowDialog(Me)
-        new_be2.Dispose()
+        manager.ShowDialog(Me)
+        manager.Dispose()
     End Sub
     Private Sub make_db()
         Dim sr As New System.IO.StreamReader("db/BE/be_data.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
