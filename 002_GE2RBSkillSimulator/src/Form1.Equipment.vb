@@ -178,7 +178,7 @@ Partial Public Class Form1
 
 #Region "ファイル"
 
-    Private Sub 追加ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles データ追加ToolStripMenuItem.Click
+    Private Sub データ追加ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles データ追加ToolStripMenuItem.Click
 
         Dim form As New weapon_set
         form.ShowDialog(Me)
@@ -325,7 +325,7 @@ Partial Public Class Form1
     End Sub
 
     '逆引きメニュー
-    Private Sub スキル逆引きToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles スキル逆引きToolStripMenuItem1.Click
+    Private Sub スキル逆引きToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles スキル逆引きToolStripMenuItem1.Click
         Dim form As New weapon_reverse
         form.ShowDialog(Me)
         form.Dispose()
@@ -350,7 +350,8 @@ Partial Public Class Form1
         rank_shield.Text = "-"
         Label14.Text = "："
 
-        ' If this changes the selected category, ba_Click refills ba; otherwise ba keeps its list.
+        ' If this changes the selected category, ba_category_SelectedIndexChanged refills ba; otherwise
+        ' ba keeps its list.
         ba_category.Text = "ショートブレード"
 
         ' The genre handlers run after the genres are reset, and then the result is rebuilt.
@@ -475,7 +476,7 @@ Partial Public Class Form1
     End Sub
 
 #Region "セット選手紹介"
-    Private Sub 複合スキル登録ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 複合スキル登録ToolStripMenuItem1.Click
+    Private Sub 複合スキル登録ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 複合スキル登録ToolStripMenuItem1.Click
         Dim form As New full_set
         form.ShowDialog(Me)
         form.Dispose()
@@ -484,7 +485,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Lists column 1 of each row whose column 0 equals the selected category.
     ''' </summary>
-    Private Sub ba_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ba_category.SelectedIndexChanged
+    Private Sub ba_category_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ba_category.SelectedIndexChanged
 
         ba.Items.Clear()
 

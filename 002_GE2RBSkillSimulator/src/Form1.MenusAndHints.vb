@@ -118,7 +118,7 @@ Partial Public Class Form1
     End Sub
 
     'InfoLabel
-    Private Sub Form1_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
+    Private Sub Form1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
         ToolStripStatusLabel1.Text = "各装備を選択して「SUBMIT」ボタンを押してください。"
     End Sub
 
@@ -231,7 +231,7 @@ Partial Public Class Form1
         ToolStripStatusLabel1.Text = "条件から装備を逆引きします"
     End Sub
 
-    Private Sub スペシャルサンクスToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バージョンToolStripMenuItem.Click
+    Private Sub バージョンToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バージョンToolStripMenuItem.Click
         Dim ext As ex
 
         ext = New ex()
