@@ -1,5 +1,5 @@
 Public Class full_set
-  Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+  Private Sub full_set_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
     ' Keeps the skill name visible while scrolling sideways.
     DataGridView1.Columns(0).Frozen = True
     Me.FormBorderStyle = FormBorderStyle.FixedSingle

@@ -1,7 +1,7 @@
 Public Class mission
 
 
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub mission_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
 
@@ -406,7 +406,7 @@ Public Class mission
     ''' matching row in aragami.csv. A name listed twice gives two message boxes. CellMouseClick comes
     ''' after the click has selected its cell; under Mono CellClick comes before.
     ''' </summary>
-    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseClick
+    Private Sub DataGridView1_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseClick
 
 
         Dim oneCell As DataGridViewCell

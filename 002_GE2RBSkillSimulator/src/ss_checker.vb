@@ -8,7 +8,7 @@ Public Class ss_checker
     ''' </summary>
     Public pass As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ss_checker_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
         MaximizeBox = False
         category.Items.Add("刀身データ")

@@ -80,7 +80,7 @@ Public Class weapon_reverse
 
 
     'スキルカテゴリー選択-----------------------------------------------------------
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles category.SelectedIndexChanged
+    Private Sub category_SelectedIndexChanged(sender As Object, e As EventArgs) Handles category.SelectedIndexChanged
 
         Skill_name.Items.Clear()
 

@@ -10,7 +10,7 @@ Public Class weapon_set
     ''' Load order matters: each list is filled before its Text is set, so setting Text selects an
     ''' item and fires the change handlers that fill the genre list and the base item list.
     ''' </summary>
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub weapon_set_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
         Me.AcceptButton = Button1
@@ -379,7 +379,7 @@ Public Class weapon_set
     ''' <summary>
     ''' Only keystrokes are filtered: digits and backspace are allowed.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Plus.KeyPress
+    Private Sub Plus_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Plus.KeyPress
         If e.KeyChar < "0"c OrElse "9"c < e.KeyChar Then
             If e.KeyChar <> ControlChars.Back Then
                 e.Handled = True
