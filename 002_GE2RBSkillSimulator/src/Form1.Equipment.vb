@@ -142,35 +142,35 @@ Partial Public Class Form1
         ElseIf genre = "装甲" Then
             ' Armor rows have skill pairs in 8–15 and the origin in 17. They follow the same
             ' oldest-first order and 合成 rule as guns.
-            Dim reader_gun As New StreamReader(shield_pass, Encoding.GetEncoding("Shift-JIS"))
-            Dim line_gun As String = reader_gun.ReadLine()
-            Dim line_gun_array() As String
+            Dim reader_shield As New StreamReader(shield_pass, Encoding.GetEncoding("Shift-JIS"))
+            Dim line_shield As String = reader_shield.ReadLine()
+            Dim line_shield_array() As String
 
-            line_gun = reader_gun.ReadLine()
-            Do Until IsNothing(line_gun)
+            line_shield = reader_shield.ReadLine()
+            Do Until IsNothing(line_shield)
 
-                line_gun_array = line_gun.Split(",")
+                line_shield_array = line_shield.Split(",")
 
-                If line_gun_array(1) = weapon And Not line_gun_array(17) = "合成" Then
-                    weapon_origin(line_gun_array(17), genre)
-                    Result.Text = Result.Text & System.Environment.NewLine & "　　　[Rank" & line_gun_array(2) & " " & line_gun_array(1) & "]" & System.Environment.NewLine
-                    If Not line_gun_array(8) = "" Then
-                        Result.Text = Result.Text & "　　　　・" & line_gun_array(8) & " Lv" & line_gun_array(9) & System.Environment.NewLine
+                If line_shield_array(1) = weapon And Not line_shield_array(17) = "合成" Then
+                    weapon_origin(line_shield_array(17), genre)
+                    Result.Text = Result.Text & System.Environment.NewLine & "　　　[Rank" & line_shield_array(2) & " " & line_shield_array(1) & "]" & System.Environment.NewLine
+                    If Not line_shield_array(8) = "" Then
+                        Result.Text = Result.Text & "　　　　・" & line_shield_array(8) & " Lv" & line_shield_array(9) & System.Environment.NewLine
                     End If
-                    If Not line_gun_array(10) = "" Then
-                        Result.Text = Result.Text & "　　　　・" & line_gun_array(10) & " Lv" & line_gun_array(11) & System.Environment.NewLine
+                    If Not line_shield_array(10) = "" Then
+                        Result.Text = Result.Text & "　　　　・" & line_shield_array(10) & " Lv" & line_shield_array(11) & System.Environment.NewLine
                     End If
-                    If Not line_gun_array(12) = "" Then
-                        Result.Text = Result.Text & "　　　　・" & line_gun_array(12) & " Lv" & line_gun_array(13) & System.Environment.NewLine
+                    If Not line_shield_array(12) = "" Then
+                        Result.Text = Result.Text & "　　　　・" & line_shield_array(12) & " Lv" & line_shield_array(13) & System.Environment.NewLine
                     End If
-                    If Not line_gun_array(14) = "" Then
-                        Result.Text = Result.Text & "　　　　・" & line_gun_array(14) & " Lv" & line_gun_array(15) & System.Environment.NewLine
+                    If Not line_shield_array(14) = "" Then
+                        Result.Text = Result.Text & "　　　　・" & line_shield_array(14) & " Lv" & line_shield_array(15) & System.Environment.NewLine
                     End If
                 End If
 
-                line_gun = reader_gun.ReadLine()
+                line_shield = reader_shield.ReadLine()
             Loop
-            reader_gun.Close()
+            reader_shield.Close()
         End If
     End Sub
 
