@@ -218,12 +218,12 @@ Public Class weapon_set
     ''' Returns False after showing a message when Name exactly matches column 1 of any row in
     ''' either file. Rows with an empty first column are skipped.
     ''' </summary>
-    Private Function nameCheck(Name As String, category As String, custom_category As String)
+    Private Function nameCheck(Name As String, pass As String, custom_pass As String)
         Dim sw_chara() As String
         Dim chara() As String
         Dim sw_show As String
         Dim show As String
-        Dim c As New System.IO.StreamReader(category, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Dim c As New System.IO.StreamReader(pass, System.Text.Encoding.GetEncoding("Shift-JIS"))
         sw_show = c.ReadLine()
         Do Until IsNothing(sw_show)
             sw_chara = sw_show.Split(",")
@@ -237,7 +237,7 @@ Public Class weapon_set
             sw_show = c.ReadLine()
         Loop
         c.Close()
-        Dim custom As New System.IO.StreamReader(custom_category, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Dim custom As New System.IO.StreamReader(custom_pass, System.Text.Encoding.GetEncoding("Shift-JIS"))
         show = custom.ReadLine()
         Do Until IsNothing(show)
             chara = show.Split(",")
