@@ -137,7 +137,7 @@ Partial Public Class Form1
             temp = str
 
             'カンマ区切り１セルずつをstore(n)として取得
-            store = temp.Split(CType(",", Char))
+            store = temp.Split(","c)
 
             'セルに記入がある場合
             If str <> "" Then
@@ -164,7 +164,7 @@ Partial Public Class Form1
         End While
 
         '武器種をba_categoryに適用
-        ba_category.Text = CType(genre_sword.Text, String)
+        ba_category.Text = genre_sword.Text
 
         sv.Close()
 
@@ -201,7 +201,7 @@ Partial Public Class Form1
             temp = str
 
             'カンマ区切り１セルずつをstore(n)として取得
-            store = temp.Split(CType(",", Char))
+            store = temp.Split(","c)
 
             'セルに記入がある場合
             If str <> "" Then
@@ -259,7 +259,7 @@ Partial Public Class Form1
             temp = str
 
             'カンマ区切り１セルずつをstore(n)として取得
-            store = temp.Split(CType(",", Char))
+            store = temp.Split(","c)
 
             'セルに記入がある場合
             If str <> "" Then

@@ -23,7 +23,7 @@ Partial Public Class Form1
         ' least 16 fields, or reading column 15 throws.
         Try
             While Not IsNothing(line)
-                data = line.Split(CChar(","))
+                data = line.Split(","c)
 
                 If shield.Text = data(1) Then
                     ' Columns 8, 10, 12 and 14 hold skill names, and the column after each holds its
@@ -295,7 +295,7 @@ Partial Public Class Form1
             line = sr.ReadLine
 
             While Not IsNothing(line)
-                data = line.Split(CChar(","))
+                data = line.Split(","c)
 
                 If data(0) <> "" Then
                     ' The custom marker sits in column 18 for swords, 17 for guns and 16 for
@@ -328,7 +328,7 @@ Partial Public Class Form1
             line = sr.ReadLine
 
             While Not IsNothing(line)
-                data = line.Split(CChar(","))
+                data = line.Split(","c)
 
                 If data(0) <> "" Then
                     If data(17) = "【カスタム神機】" Then
@@ -356,7 +356,7 @@ Partial Public Class Form1
             line = sr.ReadLine
 
             While Not IsNothing(line)
-                data = line.Split(CChar(","))
+                data = line.Split(","c)
 
                 If data(0) <> "" Then
                     If data(16) = "【カスタム神機】" Then

@@ -106,7 +106,7 @@ Public Class property_reverse
             ' shifts every later index. Every line needs at least three fields, because part(2) is
             ' read for all of them; a blank line throws here at the rank test. A line that is
             ' added to the grid needs ten fields, because part(6) to part(9) are copied.
-            part = line.Split(CType(",", Char()))
+            part = line.Split(","c)
             ' In VB, Or evaluates both operands, so part(2) is read even when すべて is selected.
             ' Rank is compared as text, so the CSV field must read exactly like the combo item:
             ' "15", not " 15" or "015".
@@ -584,7 +584,7 @@ Public Class property_reverse
         While Not IsNothing(line)
             ' Every line needs three fields for the rank test, and a line added to the grid needs
             ' nine, because part(5) to part(8) are copied.
-            part = line.Split(CType(",", Char()))
+            part = line.Split(","c)
             If rank.Text = "すべて" Or rank.Text = part(2) Then
                 If category = "" Or category = part(0) Then
 
@@ -1050,7 +1050,7 @@ Public Class property_reverse
         line = stReader.ReadLine() '項目部分は取得してはいけないので最初に一行読み込んでおく
         line = stReader.ReadLine() '項目の一行飛び
         While Not IsNothing(line)
-            part = line.Split(CType(",", Char()))
+            part = line.Split(","c)
             If rank.Text = "すべて" Or rank.Text = part(2) Then
                 If category = "" Or category = part(0) Then
 
