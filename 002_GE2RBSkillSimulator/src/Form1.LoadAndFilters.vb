@@ -112,7 +112,7 @@ Partial Public Class Form1
         ' This also handles a click on the weapon box, so every click reloads the whole list from
         ' the file and clears the skill list.
         Dim str As String, sv As StreamReader
-        Dim temp As String, store As String()
+        Dim store As String()
         ' Keep the current choice before the list is cleared, so the same name can be set back as
         ' the box's text after the filtered names are reloaded.
         Dim str2 As String = sword.Text '選択していた武器を選択し直せるように
@@ -134,10 +134,8 @@ Partial Public Class Form1
         While (Not IsNothing(str))
             ' Blank lines are skipped below. Every other line needs at least three comma-separated
             ' cells.
-            temp = str
-
             'カンマ区切り１セルずつをstore(n)として取得
-            store = temp.Split(","c)
+            store = str.Split(","c)
 
             'セルに記入がある場合
             If str <> "" Then
@@ -182,7 +180,7 @@ Partial Public Class Form1
         ' This uses the same CSV layout, four-way filter and choice restore as the sword list, but
         ' it leaves ba_category unchanged.
         Dim str As String, sv As StreamReader
-        Dim temp As String, store As String()
+        Dim store As String()
         Dim str2 As String = gun.Text
         Dim item_name As String
 
@@ -198,10 +196,8 @@ Partial Public Class Form1
 
         str = sv.ReadLine()
         While (Not IsNothing(str))
-            temp = str
-
             'カンマ区切り１セルずつをstore(n)として取得
-            store = temp.Split(","c)
+            store = str.Split(","c)
 
             'セルに記入がある場合
             If str <> "" Then
@@ -240,7 +236,7 @@ Partial Public Class Form1
         ' This uses the same CSV layout, four-way filter and choice restore as the sword list, and
         ' it also clears shield_skill on every click.
         Dim str As String, sv As StreamReader
-        Dim temp As String, store As String()
+        Dim store As String()
         Dim str2 As String = shield.Text
         Dim item_name As String
 
@@ -256,10 +252,8 @@ Partial Public Class Form1
 
         str = sv.ReadLine()
         While (Not IsNothing(str))
-            temp = str
-
             'カンマ区切り１セルずつをstore(n)として取得
-            store = temp.Split(","c)
+            store = str.Split(","c)
 
             'セルに記入がある場合
             If str <> "" Then

@@ -564,10 +564,8 @@ Partial Public Class Form1
             For j = i + 1 To max_skill_slot Step 1
                 If skill(j, 0) = skill(i, 0) Then
                     If Not (skill(j, 1) = "" Or skill(i, 1) = "") Then
-                        Dim l As Integer
-                        l = Integer.Parse(skill(j, 1)) + Integer.Parse(skill(i, 1))
                         ' The Integer sum is stored back into the string array as text.
-                        skill(j, 1) = l
+                        skill(j, 1) = Integer.Parse(skill(j, 1)) + Integer.Parse(skill(i, 1))
                         skill(i, 0) = ""
                     End If
                 End If

@@ -9,8 +9,7 @@ Public Class jinki_data
     Private skills_str As String             'スキルをまとめたもの
 
     Sub New(ByVal str As String)
-        Dim s = str
-        Dim csv() As String = s.Split(New Char() {","c})
+        Dim csv() As String = str.Split(New Char() {","c})
         Dim skill_str() As String
 
         jinki_name = csv(1)             'エレメントランスのみ、名前にカンマの代わりに全角スペースを使っている
