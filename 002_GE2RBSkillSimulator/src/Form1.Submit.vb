@@ -175,7 +175,7 @@ Partial Public Class Form1
                     Result.Text += "　　　　空きスロット：" & j_sword & Environment.NewLine
 
                     '武器の合成元
-                    If CheckBox2.CheckState = 1 And s(19) <> "合成" Then
+                    If CheckBox2.CheckState = CheckState.Checked And s(19) <> "合成" Then
                         weapon_origin(s(19), "刀身")
                     End If
                 End If
@@ -374,7 +374,7 @@ Partial Public Class Form1
                     Result.Text += "　　　　空きスロット：" & j_shield & Environment.NewLine
 
                     '武器の合成元
-                    If CheckBox2.CheckState = 1 And s_shield(17) <> "合成" Then
+                    If CheckBox2.CheckState = CheckState.Checked And s_shield(17) <> "合成" Then
                         weapon_origin(s_shield(17), "装甲")
                     End If
                 End If
