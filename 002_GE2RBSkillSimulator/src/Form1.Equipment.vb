@@ -262,37 +262,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Fills the saved-set list from column 1 of custom/myset.csv.
+    ''' Fills the saved-set list from column 1 of custom/myset.csv. It also runs on every click on
+    ''' the list, so sets written by the registration dialog appear without a restart. The list is
+    ''' cleared first to avoid repeats.
     ''' </summary>
-    Private Sub myset_method()
-
-        myset.Items.Clear()
-        Dim reader As New StreamReader("custom/myset.csv", Encoding.GetEncoding("Shift-JIS"))
-        Dim line As String = reader.ReadLine()
-        Dim line_array() As String
-        Dim item As String
-
-        line = reader.ReadLine()
-
-        Do Until IsNothing(line)
-
-            line_array = line.Split(",")
-            item = line_array(1)
-
-            myset.Items.Add(item)
-            line = reader.ReadLine()
-        Loop
-
-        reader.Close()
-
-    End Sub
-
-    ''' <summary>
-    ''' Rebuilds the saved-set list on every click, so sets written by the registration dialog
-    ''' appear without a restart. The list is cleared first to avoid repeats. The body matches the
-    ''' overload without parameters.
-    ''' </summary>
-    Private Sub myset_method(ByVal sender As Object, ByVal e As System.EventArgs) Handles myset.Click
+    Private Sub myset_method() Handles myset.Click
 
         myset.Items.Clear()
         Dim reader As New StreamReader("custom/myset.csv", Encoding.GetEncoding("Shift-JIS"))
